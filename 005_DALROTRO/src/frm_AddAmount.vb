@@ -1,0 +1,57 @@
+Public Class frm_AddAmount
+    Private Sub txt_AddAmount_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt_AddAmount.GotFocus
+
+        '## error handler
+        On Error Resume Next
+        txt_AddAmount.SelectAll()
+
+    End Sub
+
+    Private Sub btn_OK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_OK.Click
+
+        '## error handler
+        On Error Resume Next
+        If CDbl(txt_AddAmount.Text) = 0 Then
+            MsgBox("Nie je možné zadať nulové množstvo.", MsgBoxStyle.Information, "ELMELIA PDA")
+            Exit Sub
+        End If
+        Me.DialogResult = Windows.Forms.DialogResult.OK
+        Me.Close()
+
+    End Sub
+
+    Public Sub New(ByVal InputValue As Decimal, ByVal u_StockCardName As String, ByVal u_StockCardUnit As String, ByVal u_Amount As String)
+
+        Me.InitializeComponent()
+
+        txt_AddAmount.Text = InputValue
+        lbl_StockCardName.Text = u_StockCardName
+        lbl_Unit.Text = u_StockCardUnit
+        lbl_Amount.Text = u_Amount
+
+    End Sub
+
+    Private Sub frm_AmountDelivered_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+
+        If e.KeyCode = APP_KEYCODE_ENTER Then
+            If Me.txt_AddAmount.Focused Then Me.btn_OK_Click(Nothing, Nothing)
+        End If
+
+    End Sub
+
+    Private Sub frm_AmountDelivered_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        '## error handler
+        On Error Resume Next
+        Me.BackColor = Color.White
+
+    End Sub
+
+    Private Sub MenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
+
+        '## error handler
+        On Error Resume Next
+        Me.Close()
+
+    End Sub
+End Class
