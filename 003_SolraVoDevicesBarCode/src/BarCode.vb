@@ -10,6 +10,8 @@ Public Class BarCode
         KeyboardEmulation
         Symbol_MC70
         Honeywell_DX
+        AUTO = 5
+        HTTscanner
     End Enum
 
     Private prp_DeviceType As enm_DeviceTypes = enm_DeviceTypes.Unknown
@@ -139,8 +141,7 @@ Public Class BarCode
         Dim lcIndex As Integer = -1
         Dim lcDeviceList As List(Of String) = GetDeviceList()
 
-        lcIndex = lcDeviceList.FindIndex( _
-                  Function(item As String) item = u_Name)
+        lcIndex = lcDeviceList.IndexOf(u_Name)
 
         If lcIndex < 1 Then
             Throw New Exception("Nepodporované zariadenie.")

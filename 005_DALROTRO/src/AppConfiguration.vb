@@ -11,7 +11,7 @@ Public Class AppConfiguration
     Public Shared ReadOnly Property GetPath() As String
         Get
             Dim resultSTR As String = Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase
-            resultSTR = resultSTR.Substring(0, resultSTR.LastIndexOf("\"))
+            resultSTR = IO.Path.GetDirectoryName(New Uri(resultSTR).LocalPath)
             Return resultSTR
         End Get
     End Property
@@ -368,16 +368,16 @@ Public Class AppConfiguration
 
 #End Region
 
-    Private prp_ELMELIA_Stocks As cls_ELMELIA_Stocks = Nothing
+    Private prp_OBERON_Stocks As cls_OBERON_Stocks = Nothing
     ''' <summary>Vsetky Dostupne Obchody verejne.</summary>
-    Public ReadOnly Property ELMELIA_Stocks() As cls_ELMELIA_Stocks
+    Public ReadOnly Property OBERON_Stocks() As cls_OBERON_Stocks
         Get
-            Return prp_ELMELIA_Stocks
+            Return prp_OBERON_Stocks
         End Get
     End Property
-    Public Class cls_ELMELIA_Stocks
-        Private prp_StockList As List(Of cls_ELMELIA_Stock) = New List(Of cls_ELMELIA_Stock)
-        Public Class cls_ELMELIA_Stock
+    Public Class cls_OBERON_Stocks
+        Private prp_StockList As List(Of cls_OBERON_Stock) = New List(Of cls_OBERON_Stock)
+        Public Class cls_OBERON_Stock
             Private prp_Name As String = String.Empty
             Private prp_IDNum As String = String.Empty
 
@@ -401,20 +401,20 @@ Public Class AppConfiguration
             End Property
         End Class
         ''' <summary>Vsetky obchody, ktore su dostupne na zober tovar. Ziskane z Web Service server.</summary>
-        Public Property StockList() As List(Of cls_ELMELIA_Stock)
+        Public Property StockList() As List(Of cls_OBERON_Stock)
             Get
                 Return prp_StockList
             End Get
-            Set(value As List(Of cls_ELMELIA_Stock))
+            Set(value As List(Of cls_OBERON_Stock))
                 prp_StockList = value
             End Set
         End Property
     End Class
-    Private prp_ELMELIA_Stock As cls_ELMELIA_Stocks.cls_ELMELIA_Stock = Nothing
+    Private prp_OBERON_Stock As cls_OBERON_Stocks.cls_OBERON_Stock = Nothing
     ''' <summary>Vyber z medzi nacitanych obchodov, ten ktory je dostupny z Web Services Server.</summary>
-    Public ReadOnly Property ELMELIA_Stock() As cls_ELMELIA_Stocks.cls_ELMELIA_Stock
+    Public ReadOnly Property OBERON_Stock() As cls_OBERON_Stocks.cls_OBERON_Stock
         Get
-            Return prp_ELMELIA_Stock
+            Return prp_OBERON_Stock
         End Get
     End Property
 
@@ -423,8 +423,8 @@ Public Class AppConfiguration
         prp_Communication = New cls_Communication
         prp_Company = New cls_Company
         prp_CashRegister = New cls_CashRegister
-        prp_ELMELIA_Stocks = New cls_ELMELIA_Stocks
-        prp_ELMELIA_Stock = New cls_ELMELIA_Stocks.cls_ELMELIA_Stock
+        prp_OBERON_Stocks = New cls_OBERON_Stocks
+        prp_OBERON_Stock = New cls_OBERON_Stocks.cls_OBERON_Stock
     End Sub
 
     Public Function Load() As ZalvonoException

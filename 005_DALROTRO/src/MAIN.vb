@@ -38,6 +38,12 @@ Module MAIN
 
     End Sub
 
+    Public Sub Set_ApplicationFormParameters(ByVal u_Form As System.Windows.Forms.Form, Optional ByVal u_Text As String = APP_NAME, Optional ByVal u_ControlBox As Boolean = True)
+        On Error Resume Next
+        u_Form.Text = u_Text
+        u_Form.ControlBox = u_ControlBox
+    End Sub
+
     Private Sub z_Status_SplashSet(ByVal u_Text As String, ByVal u_Percent As Integer)
 
         On Error Resume Next

@@ -1,4 +1,4 @@
-Imports OBERONSaleEngine
+Imports DALROTRO.OBERONSaleEngine
 Imports DALROTRO.MAIN
 Imports SolraVo.Basic.Exceptions
 Imports SolraVo.Basic.XML

@@ -5,7 +5,7 @@ Imports SolraVo.Basic.Exceptions
 Imports SolraVo.Basic.Exceptions.mod_Exceptions
 Imports SolraVo.Basic.Reflexion.mod_Reflexion
 Imports SolraVo.Basic.XML
-Imports OBERONSaleEngine
+Imports DALROTRO.OBERONSaleEngine
 
 Public Class ReceiveNote
     Implements IDisposable

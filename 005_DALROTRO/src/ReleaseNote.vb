@@ -61,7 +61,7 @@ Public Class ReleaseNote
             For i As Integer = 0 To ReleaseNote_Items.Count - 1
                 prp_TotalPrice = prp_TotalPrice + ReleaseNote_Items(i).PriceWithVAT
             Next
-            prp_TotalPrice = Round(Convert.ToDouble(prp_TotalPrice), 2, enm_RoundType.Mathematical)
+            prp_TotalPrice = Round(Convert.ToDouble(prp_TotalPrice), 2, enm_RoundType.Math)
 
             Return prp_TotalPrice
         End Get
@@ -132,7 +132,7 @@ Public Class ReleaseNote
 
                 If u_AddToExisting = True Then
                     ReleaseNote_Items(i).AmountToSell = ReleaseNote_Items(i).AmountToSell + item.AmountToSell
-                    ReleaseNote_Items(i).AmountToSell = Round(Convert.ToDouble(ReleaseNote_Items(i).AmountToSell), 2, enm_RoundType.Mathematical)
+                    ReleaseNote_Items(i).AmountToSell = Round(Convert.ToDouble(ReleaseNote_Items(i).AmountToSell), 2, enm_RoundType.Math)
 
                     'Upozornenie na zmenu položky
                     on_ItemChange(enm_Action.Edit, ReleaseNote_Items(i))

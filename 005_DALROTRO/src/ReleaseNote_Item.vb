@@ -422,7 +422,7 @@ Public Class ReleaseNote_Item
 
 #Region "Methods"
 
-    Public Sub From_StockCard(ByVal u_StockCard As ELMELIASaleEngine.StockCard, ByVal u_AmountToSell As Decimal)
+    Public Sub From_StockCard(ByVal u_StockCard As OBERONSaleEngine.StockCard, ByVal u_AmountToSell As Decimal)
         On Error Resume Next
 
         ' Copy the necessary values

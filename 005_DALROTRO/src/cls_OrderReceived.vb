@@ -254,7 +254,7 @@ Public Class cls_OrderReceived
          Dim lc_Price_WithVAT As New Decimal
          lc_Price_WithVAT = 0
          lc_Price_WithVAT = AmountToSell * Price_WithVAT_Unit
-         lc_Price_WithVAT = New Decimal(SolraVo.Basic.Numerics.Round(Convert.ToDouble(lc_Price_WithVAT), pb_AppEngine.AppConfiguration.Company.PriceRounding_WithVAT, SolraVo.Basic.Numerics.enm_RoundType.stat_Math_Round))
+         lc_Price_WithVAT = New Decimal(SolraVo.Basic.Numerics.Round(Convert.ToDouble(lc_Price_WithVAT), pb_AppEngine.AppConfiguration.Company.PriceRounding_WithVAT, SolraVo.Basic.Numerics.enm_RoundType.Math))
          prp_Price_WithVAT = lc_Price_WithVAT
          Return prp_Price_WithVAT
       End Get

@@ -6,8 +6,8 @@ Public Class frm_BusinessPartner_ReceiveNote
 
   Private Sub frm_BusinessPartner_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
     On Error Resume Next
-    RemoveHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
-    RemoveHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
+    RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
+    RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
     If txtbox_Name.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Name = txtbox_Name.Text.ToString()
     If txtbox_City.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Obec = txtbox_City.Text.ToString()
     If txtbox_ICO.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.ICO = txtbox_ICO.Text.ToString()
@@ -44,7 +44,7 @@ Public Class frm_BusinessPartner_ReceiveNote
     txtbox_Name.SelectAll()
   End Sub
 
-  Private Sub eh_ELMELIASaleEngine_ev_BusinessPartnerFound(ByVal u_BusinessPartner As ELMELIASaleEngine.BusinessPartner)
+  Private Sub eh_ELMELIASaleEngine_ev_BusinessPartnerFound(ByVal u_BusinessPartner As OBERONSaleEngine.BusinessPartner)
     On Error Resume Next
     txtbox_Name.Text = u_BusinessPartner.Name
     txtbox_City.Text = u_BusinessPartner.Obec
@@ -60,10 +60,10 @@ Public Class frm_BusinessPartner_ReceiveNote
 
     'This call is required by the Windows Form Designer.
     InitializeComponent()
-    RemoveHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
-    AddHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
-    RemoveHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
-    AddHandler pb_AppEngine.ELMELIASaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
+    RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
+    AddHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
+    RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
+    AddHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
     'Add any initialization after the InitializeComponent() call.
 
   End Sub
@@ -101,7 +101,7 @@ Public Class frm_BusinessPartner_ReceiveNote
       btn_FindBusinessPartner.Enabled = False
 
       Dim Result As ZalvonoException
-      Result = pb_AppEngine.ELMELIASaleEngine.Find_BusinessPartners_ByFilter(txtbox_Name.Text)
+      Result = pb_AppEngine.OBERONSaleEngine.Find_BusinessPartners_ByFilter(txtbox_Name.Text)
       If Result.Result = True Then btn_FindBusinessPartner.Enabled = True
     Else
       MsgBox("Názov obchodného partnera musí obsahovať aspon 3 znaky.", MsgBoxStyle.Information, "Obchodný partner")

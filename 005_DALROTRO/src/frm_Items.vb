@@ -514,7 +514,7 @@ Public Class frm_Items
         Cursor.Current = Cursors.WaitCursor
 
 
-        lc_Result = SolraVo.Basic.XML.mod_XML.OBERONXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType._Order, "PDA", "Admin", "Webová služba", lc_XmlDocument)
+        lc_Result = SolraVo.Basic.XML.mod_XML.OBERONXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType.OBERON_Document, "PDA", "Admin", "Webová služba", lc_XmlDocument)
         If lc_Result.Result = False Then
             MsgBox("Chyba pri vytváraní databázového pripojenia. " & lc_Result.GetFullDescription(), MsgBoxStyle.Critical, "OBERON PDA")
             Me.MenuItem2.Enabled = True

@@ -490,7 +490,7 @@ Public Class frm_Order_Items
 
             Cursor.Current = Cursors.WaitCursor
 
-            lc_Exception = XML.mod_XML.OBERONXmlDocument_Create(XML.mod_XML.enm_XmlCommunication_FileType.ft_HTTP, "PDA", "Admin", "Webová služba", lc_XMLDoc) 'vytvorenie noveho xml suboru
+            lc_Exception = XML.mod_XML.OBERONXmlDocument_Create(XML.mod_XML.enm_XmlCommunication_FileType.OBERON_Document, "PDA", "Admin", "Webová služba", lc_XMLDoc) 'vytvorenie noveho xml suboru
             If lc_Exception.Result = False Then
                 MsgBox("Chyba pri vytváraní XML dokumentu. " & lc_Exception.GetFullDescription, MsgBoxStyle.Critical, "OBERON PDA")
                 GoTo lb_ExitSub

@@ -101,7 +101,7 @@ Partial Class frm_ReceiveNote_Items
         Column37.SelectionStyle = "Text"
         Column37.Style = "Text"
         Column37.Width = 130
-        Column38.Alignment = Renvaren.Controls.SmartGrid.Alignment.Right
+        Column38.Alignment = Renvaren.Controls.SmartGrid.Alignment.MiddleRight
         Column38.AlternatingStyle = "Text"
         Column38.DataMember = "AmountToSell"
         Column38.HeaderStyle = "Columnus"
@@ -109,7 +109,7 @@ Partial Class frm_ReceiveNote_Items
         Column38.SelectionStyle = "Text"
         Column38.Style = "Text"
         Column38.Width = 70
-        Column39.Alignment = Renvaren.Controls.SmartGrid.Alignment.Right
+        Column39.Alignment = Renvaren.Controls.SmartGrid.Alignment.MiddleRight
         Column39.AlternatingStyle = "Text"
         Column39.DataMember = "PriceWithVAT"
         Column39.HeaderStyle = "Columnus"
@@ -117,7 +117,7 @@ Partial Class frm_ReceiveNote_Items
         Column39.SelectionStyle = "Text"
         Column39.Style = "Text"
         Column39.Width = 50
-        Column40.Alignment = Renvaren.Controls.SmartGrid.Alignment.Right
+        Column40.Alignment = Renvaren.Controls.SmartGrid.Alignment.MiddleRight
         Column40.AlternatingStyle = "Text"
         Column40.DataMember = "PriceWithVATUnit"
         Column40.HeaderStyle = "Columnus"

@@ -590,7 +590,7 @@ Public Class frm_ReceiveNote_Items
                             Cursor.Current = Cursors.WaitCursor
 
                             '-1. Create XMLDocument
-                            i_Error = SolraVo.Basic.XML.mod_XML.OBERONXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType.Type101, "PDA", "Admin", "Webová služba", h_XMLDocument)
+                            i_Error = SolraVo.Basic.XML.mod_XML.OBERONXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType.OBERON_Document, "PDA", "Admin", "Webová služba", h_XMLDocument)
 
                             If Not i_Error.Result Then
                                 MsgBox("Chyba pri vytváraní XML dokumentu. " & i_Error.GetFullDescription, MsgBoxStyle.Critical, "OBERON PDA")

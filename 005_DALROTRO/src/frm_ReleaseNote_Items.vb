@@ -25,8 +25,8 @@ Public Class frm_ReleaseNote_Items
         InitializeComponent()
 
         '---- Add any initialization after the InitializeComponent() call.
-        AddHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
-        AddHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
+        AddHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
+        AddHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
         AddHandler MAIN.pb_AppEngine.ev_WebServiceConnection, AddressOf eh_WebServiceConnection
 
         lc_ScanBarCodeList = New List(Of cls_ScanBarCodeItem)
@@ -53,8 +53,8 @@ Public Class frm_ReleaseNote_Items
                 Me.lc_ReleaseNote.ReleaseNote_Items.Clear()
                 Me.lc_ReleaseNote.Dispose()
                 Me.lc_ReleaseNote = Nothing
-                RemoveHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
-                RemoveHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
+                RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
+                RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
                 RemoveHandler MAIN.pb_AppEngine.ev_WebServiceConnection, AddressOf eh_WebServiceConnection
             Else
                 e.Cancel = True
@@ -68,8 +68,8 @@ Public Class frm_ReleaseNote_Items
             Me.lc_ReleaseNote.ReleaseNote_Items.Clear()
             Me.lc_ReleaseNote.Dispose()
             Me.lc_ReleaseNote = Nothing
-            RemoveHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
-            RemoveHandler MAIN.pb_AppEngine.ELMELIASaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
+            RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf eh_ELMELIASaleEngine_ev_StockCardFound
+            RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf lc_ELMELIASaleEngine_ev_StockCardNotFound
             RemoveHandler MAIN.pb_AppEngine.ev_WebServiceConnection, AddressOf eh_WebServiceConnection
         End If
 
@@ -281,7 +281,7 @@ Public Class frm_ReleaseNote_Items
         End If
     End Sub
 
-    Private Sub eh_ELMELIASaleEngine_ev_StockCardFound(ByVal u_StockCard As ELMELIASaleEngine.StockCard)
+    Private Sub eh_ELMELIASaleEngine_ev_StockCardFound(ByVal u_StockCard As OBERONSaleEngine.StockCard)
         On Error Resume Next
 
         Me.TimerBarcode.Enabled = False
@@ -459,7 +459,7 @@ Public Class frm_ReleaseNote_Items
         Cursor.Current = Cursors.WaitCursor
         Dim EX As SolraVo.Basic.Exceptions.ZalvonoException
 
-        EX = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardFind_Inventory(Me.txt_StockCard_Number.Text, Me.BusinessPartnerIDNum)
+        EX = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardFind_Inventory(Me.txt_StockCard_Number.Text, Me.BusinessPartnerIDNum)
         Me.txt_StockCard_Number.Text = ""
         Me.txt_StockCard_Number.Focus()
         Cursor.Current = Cursors.Default
@@ -499,14 +499,14 @@ Public Class frm_ReleaseNote_Items
         On Error Resume Next
         Me.MenuItem2.Enabled = False
 
-        Dim DL As DALROTRO.ELMELIA_WebService.ResultValueOfstring
-        Dim DSTOCKS As DALROTRO.ELMELIA_WebService.ResultValueOfArrayOfStockWzKyX03Q
+        Dim DL As DALROTRO.OBERON_WebService.ResultValueOfstring
+        Dim DSTOCKS As DALROTRO.OBERON_WebService.ResultValueOfArrayOfStockWzKyX03Q
         Dim EX As SolraVo.Basic.Exceptions.ZalvonoException = SolraVo.Basic.Exceptions.GetDefault()
-        Dim V As DALROTRO.ELMELIA_WebService.VersionInfo
+        Dim V As DALROTRO.OBERON_WebService.VersionInfo
         Dim XmlDoc As System.Xml.XmlDocument = Nothing
         Dim XMLNode As System.Xml.XmlNode = Nothing
-        Dim lc_XMLCommunication_Arg As DALROTRO.ELMELIA_WebService.SetStock_ReleaseNoteFromXML_Arg
-        Dim lc_Args As List(Of DALROTRO.ELMELIA_WebService.SetStock_ReleaseNoteFromXML_Arg)
+        Dim lc_XMLCommunication_Arg As DALROTRO.OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
+        Dim lc_Args As List(Of DALROTRO.OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
         Dim lc_Stocks As List(Of Long)
 
 
@@ -517,7 +517,7 @@ Public Class frm_ReleaseNote_Items
             Exit Sub
         Else
             Dim ISVer As Boolean = False
-            V = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.GetVersion
+            V = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.GetVersion
             If Not (V Is Nothing) Then ISVer = True Else ISVer = False
 
             If ISVer = False Then
@@ -526,7 +526,7 @@ Public Class frm_ReleaseNote_Items
                 Me.MenuItem2.Enabled = True
                 Exit Sub
             End If
-            DL = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.LoginUser(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName, MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginPassword)
+            DL = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.LoginUser(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName, MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginPassword)
 
             If DL.result = False Then
                 If DL.description = String.Empty Then
@@ -540,8 +540,8 @@ Public Class frm_ReleaseNote_Items
                 Exit Sub
             End If
 
-            DSTOCKS = New DALROTRO.ELMELIA_WebService.ResultValueOfArrayOfStockWzKyX03Q
-            DSTOCKS = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.GetStock_Stocks()
+            DSTOCKS = New DALROTRO.OBERON_WebService.ResultValueOfArrayOfStockWzKyX03Q
+            DSTOCKS = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.GetStock_Stocks()
 
             If DSTOCKS.data.Length = 0 Then
                 Cursor.Current = Cursors.Default
@@ -549,15 +549,15 @@ Public Class frm_ReleaseNote_Items
                 Exit Sub
             End If
 
-            Dim lc_Item_Stock As AppConfiguration.cls_ELMELIA_Stocks.cls_ELMELIA_Stock
+            Dim lc_Item_Stock As AppConfiguration.cls_OBERON_Stocks.cls_OBERON_Stock
             For i As Integer = 0 To DSTOCKS.data.Length - 1
-                lc_Item_Stock = New AppConfiguration.cls_ELMELIA_Stocks.cls_ELMELIA_Stock
+                lc_Item_Stock = New AppConfiguration.cls_OBERON_Stocks.cls_OBERON_Stock
                 lc_Item_Stock.IDNum = CStr(DSTOCKS.data(i).IDNum)
                 lc_Item_Stock.Name = DSTOCKS.data(i).Name
-                MAIN.pb_AppEngine.AppConfiguration.ELMELIA_Stocks.StockList.Add(lc_Item_Stock)
+                MAIN.pb_AppEngine.AppConfiguration.OBERON_Stocks.StockList.Add(lc_Item_Stock)
             Next
 
-            lc_Args = New List(Of DALROTRO.ELMELIA_WebService.SetStock_ReleaseNoteFromXML_Arg)
+            lc_Args = New List(Of DALROTRO.OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
             lc_Stocks = New List(Of Long)
 
             Me.lc_ReleaseNote.GetIDNumOfStocks(lc_Stocks)
@@ -566,7 +566,7 @@ Public Class frm_ReleaseNote_Items
             '----- cyklus pre jednotlive sklady v dokumente, pre kazdy sklad zvlast XML
             For i As Integer = 0 To lc_Stocks.Count - 1
                 Cursor.Current = Cursors.WaitCursor
-                EX = SolraVo.Basic.XML.mod_XML.ELMELIAXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType.ReleaseNoteDocument, "PDA", "Admin", "Webová služba", XmlDoc)
+                EX = SolraVo.Basic.XML.mod_XML.OBERONXmlDocument_Create(SolraVo.Basic.XML.mod_XML.enm_XmlCommunication_FileType.OBERON_Document, "PDA", "Admin", "Webová služba", XmlDoc)
 
                 If Not (EX.Result) Then
                     MsgBox("Chyba pri vytváraní XML dokumentu. " & EX.GetFullDescription, MsgBoxStyle.Critical, "ELMELIA PDA")
@@ -630,7 +630,7 @@ Public Class frm_ReleaseNote_Items
                     Exit Sub
                 End If
 
-                lc_XMLCommunication_Arg = New DALROTRO.ELMELIA_WebService.SetStock_ReleaseNoteFromXML_Arg
+                lc_XMLCommunication_Arg = New DALROTRO.OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
                 lc_XMLCommunication_Arg.XMLData = XmlDoc.InnerXml
                 lc_XMLCommunication_Arg.ImportAsOriginal = True
                 lc_XMLCommunication_Arg.ImportAsOriginalSpecified = False
@@ -640,20 +640,20 @@ Public Class frm_ReleaseNote_Items
             Next
 
 
-            Dim lc_Result As DALROTRO.ELMELIA_WebService.ResultValueOfRecordBaseInfoWzKyX03Q
+            Dim lc_Result As DALROTRO.OBERON_WebService.ResultValueOfRecordBaseInfoWzKyX03Q
             Dim lc_WebService_Timeout As Integer
 
 
             For i As Integer = 0 To lc_Args.Count - 1
-                lc_WebService_Timeout = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.Timeout
-                MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.Timeout = 15000
-                lc_Result = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_Args(i))
-                MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.Timeout = lc_WebService_Timeout
+                lc_WebService_Timeout = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout
+                MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = 15000
+                lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_Args(i))
+                MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = lc_WebService_Timeout
 
                 If Not (lc_Result.result) Then
                     If lc_Result Is Nothing Then
-                        MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.Url = MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_URL
-                        V = MAIN.pb_AppEngine.ELMELIASaleEngine.StockCardInventoryService.GetVersion
+                        MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Url = MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_URL
+                        V = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.GetVersion
                         MsgBox("Objekt webovej služby je prázdny. Skontrolujte verziu programu. Táto funkcia je podporovaná od verzie Apríl/2017 (revízia 2.3.50.0).", MsgBoxStyle.Critical, "Vyskladnenie objednávky")
 
                         If Not (XmlDoc Is Nothing) Then

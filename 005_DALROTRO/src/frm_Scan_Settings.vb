@@ -94,7 +94,7 @@ Public Class frm_Scan_Settings
     End Sub
     Private Sub frm_Scan_Settings_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
-        Me.BackColor = Color.White
+        Me.BackColor = System.Drawing.Color.White
 
         With MAIN.pb_AppEngine.AppConfiguration.Communication
 

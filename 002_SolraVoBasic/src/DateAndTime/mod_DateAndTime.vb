@@ -113,7 +113,7 @@ Namespace DateAndTime
         Public Function Convert_Time_To_String(ByVal u_Value As Date) As String
             On Error Resume Next
             If (u_Value = Nothing) Then Return Nothing
-            Convert_Time_To_String = Format(u_Value, "HH:mm:ss")
+            Convert_Time_To_String = Microsoft.VisualBasic.Format(u_Value, "HH:mm:ss")
         End Function
 
         ''' <summary>
@@ -153,7 +153,7 @@ Namespace DateAndTime
             Dim formatString As String = "dd.MM.yyyy"
             If (Not String.IsNullOrEmpty(u_Format) AndAlso u_Format.Trim().Length > 0) Then formatString = u_Format
 
-            Return Format(u_Value, formatString)
+            Return Microsoft.VisualBasic.Format(u_Value, formatString)
         End Function
 
         ''' <summary>
@@ -175,12 +175,12 @@ Namespace DateAndTime
 
             form = "{0}{1}{2}"
             If (u_DateFrom.Year = u_DateTo.Year) Then
-                form = String.Format(form, Format(u_DateFrom, "dd.MM"), u_Separator, Format(u_DateTo, "dd.MM." & yearForm))
+                form = String.Format(form, Microsoft.VisualBasic.Format(u_DateFrom, "dd.MM"), u_Separator, Microsoft.VisualBasic.Format(u_DateTo, "dd.MM." & yearForm))
                 Convert_DateInterval_ToUserText = form
                 Exit Function
             End If
 
-            form = String.Format(form, Format(u_DateFrom, "dd.MM." & yearForm), u_Separator, Format(u_DateTo, "dd.MM." & yearForm))
+            form = String.Format(form, Microsoft.VisualBasic.Format(u_DateFrom, "dd.MM." & yearForm), u_Separator, Microsoft.VisualBasic.Format(u_DateTo, "dd.MM." & yearForm))
             Convert_DateInterval_ToUserText = form
         End Function
 

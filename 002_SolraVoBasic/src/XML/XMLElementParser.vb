@@ -1001,7 +1001,7 @@ Exit_Get_Node_Value:
     End Function
 
     Public Function CreateElement(ByVal u_ElementName As String,
-                                  ByVal u_SetParentElement As Boolean,
+                                  Optional ByVal u_SetParentElement As Boolean = True,
                                   Optional ByVal u_OptionalyInsertAsBaseAlement As Boolean = False) As mod_Exceptions.ZalvonoException
         On Error Resume Next
         Dim objResult As mod_Exceptions.ZalvonoException = mod_Exceptions.GetDefault

@@ -6,13 +6,13 @@ Imports System.Web.Services
 Imports System.Web.Services.Protocols
 Imports System.Xml.Serialization
 
-Namespace ELMELIA_WebService
+Namespace OBERON_WebService
 
     <System.Diagnostics.DebuggerStepThroughAttribute(), _
      System.Xml.Serialization.XmlIncludeAttribute(GetType(WebServiceBaseEngine)), _
      System.Web.Services.WebServiceBindingAttribute(Name:="BasicHttpBinding_IOBERONService", [Namespace]:="http://tempuri.org/"), _
      System.ComponentModel.DesignerCategoryAttribute("code")> _
-    Partial Public Class ELMELIAService
+    Partial Public Class OBERONService
         Inherits System.Web.Services.Protocols.SoapHttpClientProtocol
 
         Private prp_UserData As String

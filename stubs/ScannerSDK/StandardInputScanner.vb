@@ -1,0 +1,24 @@
+' Stand-in for a barcode scanner device: each line typed on the program's standard input is one scan.
+' The Symbol and Honeywell stand-ins beside this file raise those lines as reads while they are enabled.
+Friend Module StandardInputScanner
+    Friend Event LineRead(ByVal u_Text As String)
+    Private lc_Thread As System.Threading.Thread = Nothing
+    Private ReadOnly lc_Lock As New Object
+
+    Friend Sub Start()
+        SyncLock lc_Lock
+            If lc_Thread IsNot Nothing AndAlso lc_Thread.IsAlive Then Return
+            lc_Thread = New System.Threading.Thread(AddressOf ReadLines)
+            lc_Thread.IsBackground = True
+            lc_Thread.Start()
+        End SyncLock
+    End Sub
+
+    Private Sub ReadLines()
+        Dim lcLine As String = Console.In.ReadLine()
+        Do While lcLine IsNot Nothing
+            RaiseEvent LineRead(lcLine)
+            lcLine = Console.In.ReadLine()
+        Loop
+    End Sub
+End Module
