@@ -85,7 +85,7 @@ Public Class OBERONSaleEngine
     Public Shared ReadOnly Property GetPath As String
         Get
             Dim _path As String = System.Reflection.Assembly.GetExecutingAssembly().GetName.CodeBase
-            _path = _path.Substring(0, _path.LastIndexOf("\"))
+            _path = AppConfiguration.GetPath
             Return _path
         End Get
     End Property

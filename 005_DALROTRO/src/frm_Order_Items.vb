@@ -179,7 +179,7 @@ Public Class frm_Order_Items
         Get
             Dim lc_Path As String
             lc_Path = GetExecutingAssembly().GetName.CodeBase
-            lc_Path = (lc_Path.Substring(0, lc_Path.LastIndexOf("\")))
+            lc_Path = AppConfiguration.GetPath
             Return lc_Path
         End Get
     End Property

@@ -227,7 +227,7 @@ Public Class frm_ReceiveNote_Items
             Dim res As String
             res = [Assembly].GetExecutingAssembly().GetName().CodeBase
             iFullLen = res.LastIndexOf("\")
-            res = res.Substring(0, iFullLen)
+            res = AppConfiguration.GetPath
             Return res.ToString()
         End Get
     End Property

@@ -203,7 +203,7 @@ Public Class frm_ReleaseNote_Items
     Public Shared ReadOnly Property GetPath() As String
         Get
             Dim lc_Path As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase
-            lc_Path = lc_Path.Substring(0, lc_Path.LastIndexOf("\"))
+            lc_Path = AppConfiguration.GetPath
             Return lc_Path
         End Get
     End Property
