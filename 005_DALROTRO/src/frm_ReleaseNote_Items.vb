@@ -577,7 +577,7 @@ Public Class frm_ReleaseNote_Items
 
                 Dim lc_XMLElementParser As New SolraVo.Basic.XML.XMLElementParser(XmlDoc)
 
-                EX = lc_XMLElementParser.Set_ParentElement("/ELMELIA")
+                EX = lc_XMLElementParser.Set_ParentElement("/OBERON")
                 If Not (EX.Result) Then
                     MsgBox("Nepodarilo sa vytvoriť základný element v XML dokumente." & EX.GetFullDescription, MsgBoxStyle.Critical, "ELMELIA PDA")
                     Cursor.Current = Cursors.Default
