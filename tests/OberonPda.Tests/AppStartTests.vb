@@ -35,4 +35,36 @@ Public Class AppStartTests
         End With
     End Sub
 
+    Private Shared Sub WaitFor(ByVal u_States As Concurrent.BlockingCollection(Of TriState), ByVal u_Wanted As TriState)
+        Dim lc_State As TriState
+        Do
+            Assert.True(u_States.TryTake(lc_State, 15000), "no connection check in 15 s, waiting for " & u_Wanted.ToString)
+        Loop Until lc_State = u_Wanted
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionCheck_FollowsTheServer()
+        Using lc_Server As New OberonServerFixture
+            Dim lc_States As New Concurrent.BlockingCollection(Of TriState)
+            Dim lc_Engine As AppEngine = lc_Server.StartApp()
+            AddHandler lc_Engine.ev_WebServiceConnection, Sub(u_State As TriState) lc_States.Add(u_State)
+
+            WaitFor(lc_States, TriState.True)
+            lc_Server.Stop()
+            WaitFor(lc_States, TriState.False)
+            lc_Server.Start()
+            WaitFor(lc_States, TriState.True)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Login_WithWrongPassword_GivesTheServersDescription()
+        Using lc_Server As New OberonServerFixture
+            Dim lc_Service = lc_Server.StartApp().OBERONSaleEngine.StockCardInventoryService
+            Dim lc_Result = lc_Service.LoginUser(OberonServerFixture.UserName, "wrong")
+            Assert.False(lc_Result.result)
+            Assert.NotEqual("", lc_Result.description)
+        End Using
+    End Sub
+
 End Class
