@@ -506,26 +506,26 @@ Namespace DateAndTime
                         ' d : 
                         If (u_TimeSpan.Days <> Nothing) Then .Append(Math.Abs(u_TimeSpan.Days)) : .Append(":")
                         ' Hour
-                        .Append(Format(Math.Abs(u_TimeSpan.Hours), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Hours), "0#"))
                         .Append(":")
                         ' Minutes
-                        .Append(Format(Math.Abs(u_TimeSpan.Minutes), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Minutes), "0#"))
                         .Append(":")
                         ' Seconds
-                        .Append(Format(Math.Abs(u_TimeSpan.Seconds), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Seconds), "0#"))
                     End With
                 Case enm_TimeSpentFormatFypes.Normal
                     With strb
                         ' d : 
                         If (u_TimeSpan.Days <> Nothing) Then .Append(Math.Abs(u_TimeSpan.Days)) : .Append("d + ")
                         ' Hour
-                        .Append(Format(Math.Abs(u_TimeSpan.Hours), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Hours), "0#"))
                         .Append(":")
                         ' Minutes
-                        .Append(Format(Math.Abs(u_TimeSpan.Minutes), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Minutes), "0#"))
                         .Append(":")
                         ' Seconds
-                        .Append(Format(Math.Abs(u_TimeSpan.Seconds), "0#"))
+                        .Append(Microsoft.VisualBasic.Format(Math.Abs(u_TimeSpan.Seconds), "0#"))
                     End With
 
                 Case enm_TimeSpentFormatFypes.Long

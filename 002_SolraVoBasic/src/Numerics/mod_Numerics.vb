@@ -977,7 +977,7 @@ Public Module mod_Numerics
 
         'Vráť hodnoty 
         If Trim(strToString) = "" Then
-            strToString = "nula " & u_CurrencyCode
+            strToString = "nula " & u_CurrencyCode & " " & strCents
         Else
             strToString = strToString & " " & u_CurrencyCode & " " & strCents
         End If
