@@ -1500,7 +1500,7 @@ vyst:
                         lc_Order_Copy.IDNum_Specified = .IDNumSpecified
                         lc_Order_Copy.Document_State = .OrderState
                         lc_Order_Copy.Date_Delivery = .DateDelivery
-                        lc_Order_Copy.Date_Delivery.Remove(10, 9)
+                        lc_Order_Copy.Date_Delivery = lc_Order_Copy.Date_Delivery.Remove(10, 9)
                         lc_Order_Copy.Date_Document = .DateEvidence
                         lc_Order_Copy.BusinessPartner_Name = .BusinessPartner.Name
                         lc_Order_Copy.BusinessPartner_City = .BusinessPartner.Address.City

@@ -314,6 +314,7 @@ Public Class frm_Order_Items
                 lc_Result = MsgBox(lc_Message, MsgBoxStyle.YesNo)
                 If lc_Result = MsgBoxResult.Yes Then
                     Dim lc_StockCardNumber As String = grid_Order_Items.SelectedCell.Row("IDNum").ToString
+                    lc_AmountMemory.Items_AmountHistory.RemoveAt(grid_Order_Items.SelectedCell.RowIndex)
                     lc_SelectedOrder.Remove(lc_StockCardNumber)
 
                     lbl_Total_Amount.Text = lc_SelectedOrder.lc_Order_Items.Count.ToString
