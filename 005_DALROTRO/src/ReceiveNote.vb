@@ -326,6 +326,7 @@ Public Class ReceiveNote
                 If u_AddToExisting Then
                     Me.ReceiveNote_Items.Item(iIndex).AmountToSell = Decimal.Add(Me.ReceiveNote_Items.Item(iIndex).AmountToSell, item.AmountToSell)
                     Me.ReceiveNote_Items.Item(iIndex).AmountToSell = Round(Convert.ToDouble(Me.ReceiveNote_Items.Item(iIndex).AmountToSell), 2, CType(1, enm_RoundType))
+                    Me.ReceiveNote_Items.Item(iIndex).AmountToSell_Other = Decimal.Add(Me.ReceiveNote_Items.Item(iIndex).AmountToSell_Other, item.AmountToSell_Other)
                     Me.ReceiveNote_Items.Item(iIndex).PriceWithVATUnit = item.PriceWithVATUnit
                     Me.on_ItemChange(enm_Action.Edit, Me.ReceiveNote_Items.Item(iIndex))
                 Else
@@ -392,6 +393,7 @@ Public Class ReceiveNote
                     .AmountToSell = urf_StockCard_Income_Data.Amount
 
                     If urf_StockCard_Income_Data.Use_Alternate_Unit Then
+                        .AmountToSell_Other = urf_StockCard_Income_Data.Amount_Income
                         .Price_WithVAT_Unit_Other = urf_StockCard_Income_Data.PriceWithVAT_Unit_Income
                         .Unit_Other = urf_StockCard_Income_Data.Unit_Income
                         .Unit_Other_Coeficient = urf_StockCard_Income_Data.Unit_Income_Coeficient
@@ -440,9 +442,11 @@ Public Class ReceiveNote
                 If Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Name = u_StockCardName Then
                     urf_StockCard_Income_Data.PriceWithVAT_Unit = Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).PriceWithVATUnit
                     urf_StockCard_Income_Data.Unit = Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Unit
+                    urf_StockCard_Income_Data.Use_Alternate_Unit = Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Unit_Calculation
                     If Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Unit_Calculation Then
                         urf_StockCard_Income_Data.PriceWithVAT_Unit_Income = Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Price_WithVAT_Unit_Other
                         urf_StockCard_Income_Data.Unit_Income = Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Unit_Other
+                        urf_StockCard_Income_Data.Unit_Income_Coeficient = Convert.ToDouble(Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).Unit_Other_Coeficient)
                     End If
                     uExError.Result = True
                 End If

@@ -322,6 +322,7 @@ Public Class ReceiveNote_Item
         On Error Resume Next
 
         Number = u_StockCard.CardNumber
+        IDNum = u_StockCard.IDNum
         IDNum_StockCard = u_StockCard.IDNum
         IDNum_Stock = u_StockCard.Stock_IDNum
         Name = u_StockCard.Name

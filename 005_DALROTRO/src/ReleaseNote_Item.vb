@@ -427,6 +427,7 @@ Public Class ReleaseNote_Item
 
         ' Copy the necessary values
         Me.Number = u_StockCard.CardNumber
+        Me.IDNum = u_StockCard.IDNum
         Me.IDNum_StockCard = u_StockCard.IDNum
         Me.IDNum_Stock = u_StockCard.Stock_IDNum
         Me.Name = u_StockCard.Name
@@ -464,7 +465,7 @@ Public Class ReleaseNote_Item
             End If
 
             ' Check for the alternative unit
-            If u_StockCard.Unit_Outcome_Coefficient = String.Empty Or u_StockCard.Unit_Outcome_Coefficient = 0 Then
+            If u_StockCard.Unit_Outcome_Coefficient = 0 Then
                 ' No coeficient given, use the native unit.
                 Me.Unit = u_StockCard.Unit
                 Me.GridUnit = u_StockCard.Unit

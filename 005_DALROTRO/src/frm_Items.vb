@@ -326,11 +326,11 @@ Public Class frm_Items
                 Dim stockCardNewAmount As Decimal = Nothing
 
 
-                If Me.lc_AmountMemory.Items_AmountHistory(Me.SmartGrid1.SelectedCell.RowIndex).IncomingAmount.Count = 0 Then
+                frm_AmountHistory = New frm_AmountHistory(Me.lc_AmountMemory, id, stockCardName)
+                If frm_AmountHistory.lstbox_AmountHistory.Items.Count = 0 Then
                     MsgBox("Položka neobsahuje históriu dodaných množstiev.", MsgBoxStyle.Critical, "OBERON PDA")
                     Exit Sub
                 End If
-                frm_AmountHistory = New frm_AmountHistory(Me.lc_AmountMemory, id, stockCardName)
                 Cursor.Current = Cursors.Default
 
                 result = frm_AmountHistory.ShowDialog()

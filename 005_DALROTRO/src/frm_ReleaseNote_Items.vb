@@ -417,11 +417,11 @@ Public Class frm_ReleaseNote_Items
         Dim lc_IDNum As Integer = 0
         Me.lc_ReleaseNote.Get_ID(lc_ItemNumber, lc_IDNum)
         Dim lc_ItemName As String = CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("Name"))
-        If Me.lc_AmountMemory.Items_AmountHistory(Me.grid_ReleaseNote_Items.SelectedCell.RowIndex).IncomingAmount.Count = 0 Then
+        Dim lc_AmountHistory_Dialog As New frm_AmountHistory(Me.lc_AmountMemory, lc_IDNum, lc_ItemName)
+        If lc_AmountHistory_Dialog.lstbox_AmountHistory.Items.Count = 0 Then
             MsgBox("Položka neobsahuje históriu dodaných množstiev.", MsgBoxStyle.Critical, "ELMELIA PDA")
             Exit Sub
         Else
-            Dim lc_AmountHistory_Dialog As New frm_AmountHistory(Me.lc_AmountMemory, lc_IDNum, lc_ItemName)
             Cursor.Current = Cursors.Default
             Dim lc_DialogResult As DialogResult = lc_AmountHistory_Dialog.ShowDialog
 

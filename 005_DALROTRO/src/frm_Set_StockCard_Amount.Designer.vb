@@ -23,7 +23,6 @@ Partial Class frm_Set_StockCard_Amount
         Me.txt_AddAmount = New System.Windows.Forms.TextBox
         Me.btn_OK = New System.Windows.Forms.Button
         Me.btn_Retry = New System.Windows.Forms.Button
-        Me.btn_Cancel = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'lbl_AddAmount
@@ -69,19 +68,11 @@ Partial Class frm_Set_StockCard_Amount
         '
         'btn_Retry
         '
-        Me.btn_Retry.Location = New System.Drawing.Point(86, 125)
+        Me.btn_Retry.Location = New System.Drawing.Point(3, 125)
         Me.btn_Retry.Name = "btn_Retry"
         Me.btn_Retry.Size = New System.Drawing.Size(79, 33)
         Me.btn_Retry.TabIndex = 2
-        Me.btn_Retry.Text = "Iná karta"
-        '
-        'btn_Cancel
-        '
-        Me.btn_Cancel.Location = New System.Drawing.Point(3, 125)
-        Me.btn_Cancel.Name = "btn_Cancel"
-        Me.btn_Cancel.Size = New System.Drawing.Size(79, 33)
-        Me.btn_Cancel.TabIndex = 3
-        Me.btn_Cancel.Text = "Späť"
+        Me.btn_Retry.Text = "Späť"
         '
         'frm_Set_StockCard_Amount
         '
@@ -90,7 +81,6 @@ Partial Class frm_Set_StockCard_Amount
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(240, 268)
         Me.ControlBox = False
-        Me.Controls.Add(Me.btn_Cancel)
         Me.Controls.Add(Me.btn_Retry)
         Me.Controls.Add(Me.btn_OK)
         Me.Controls.Add(Me.txt_AddAmount)
@@ -112,5 +102,4 @@ Partial Class frm_Set_StockCard_Amount
     Friend WithEvents txt_AddAmount As System.Windows.Forms.TextBox
     Friend WithEvents btn_OK As System.Windows.Forms.Button
     Friend WithEvents btn_Retry As System.Windows.Forms.Button
-    Friend WithEvents btn_Cancel As System.Windows.Forms.Button
 End Class

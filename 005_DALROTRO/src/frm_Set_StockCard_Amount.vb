@@ -30,9 +30,4 @@ Public Class frm_Set_StockCard_Amount
         Me.DialogResult = Windows.Forms.DialogResult.Retry
         Me.Close()
     End Sub
-
-    Private Sub btn_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Cancel.Click
-        Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Close()
-    End Sub
 End Class
