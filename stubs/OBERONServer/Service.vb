@@ -464,28 +464,6 @@ Public Class OBERONStandIn
             .PageIndex = If(filters IsNot Nothing AndAlso filters.PageIndexSpecified AndAlso filters.PageIndex > 1, filters.PageIndex, 1), .PageCount = pageCount})
     End Function
 
-    Public Function GetStock_StockCards(ByVal filters As BookFilters, ByVal listArgs As StockCardListArg) As ResultValueOfStockCardDataWzKyX03Q
-        If listArgs Is Nothing OrElse String.IsNullOrEmpty(listArgs.StockOrStockGroupName) Then Return Fail(Of ResultValueOfStockCardDataWzKyX03Q)("Nie je zadaný názov skladu.")
-        Dim stock As StockData = FindStock(listArgs.StockOrStockGroupName)
-        If stock Is Nothing Then Return Fail(Of ResultValueOfStockCardDataWzKyX03Q)("Sklad '" & listArgs.StockOrStockGroupName & "' neexistuje.")
-        Dim level As Integer = PriceLevel(False, 0, listArgs.BusinessPartnerIDNumSpecified, listArgs.BusinessPartnerIDNum)
-
-        Dim message As String = Nothing
-        Dim pageCount As Integer
-        Dim found As List(Of CardInStock) = ApplyFilters(lc_CardsInStocks.Where(Function(s) s.Stock Is stock), filters, "StockCards",
-                                                         Function(s, field) CardField(s.Card, field), message, pageCount)
-        If found Is Nothing Then Return Fail(Of ResultValueOfStockCardDataWzKyX03Q)(message)
-
-        Dim items As StockCard() = found.Select(Function(s) New StockCard With {
-            .IDNum = s.Card.IDNum, .IDNum_Stock = s.Stock.IDNum, .Number = s.Card.Number, .Name = s.Card.Name, .BarCode = s.Card.BarCode,
-            .TextAdditional = s.Card.ProductGroup, .Unit = s.Card.Unit, .VATRate = s.Card.VATRate,
-            .PriceWithVAT1 = s.Card.Prices(0), .PriceWithVAT2 = s.Card.Prices(1), .PriceWithVAT3 = s.Card.Prices(2), .PriceWithVAT4 = s.Card.Prices(3),
-            .PriceInActionWithVAT = PriceValues(s.Card, level).PriceInActionWithVAT}).ToArray()
-        Return Ok(Of ResultValueOfStockCardDataWzKyX03Q)(New StockCardData With {
-            .Items = items, .StockOrStockGroupName = stock.Name, .PageCount = pageCount,
-            .PageIndex = If(filters IsNot Nothing AndAlso filters.PageIndexSpecified AndAlso filters.PageIndex > 1, filters.PageIndex, 1)})
-    End Function
-
     ' Sets (AmountPhysicalIsSet) or clears the counted amount of the card in the stock.
     Public Function SetStock_StockCardsInventory(ByVal StockName As String, ByVal StockCardInventoryItem As StockCardInventoryItem, ByVal u_IDNumUser As Long, ByVal u_IDNumUserSpecified As Boolean) As ResultValueOfstring
         Dim stock As StockData = FindStock(StockName)

@@ -71,12 +71,7 @@ Namespace Honeywell.DataCollection.WinCE.Decoding
             Set(ByVal value As Boolean)
                 If value = prp_Enabled Then Return
                 prp_Enabled = value
-                If value Then
-                    AddHandler StandardInputScanner.LineRead, AddressOf Scanned
-                    StandardInputScanner.Start()
-                Else
-                    RemoveHandler StandardInputScanner.LineRead, AddressOf Scanned
-                End If
+                StandardInputScanner.Listen(AddressOf Scanned, value)
             End Set
         End Property
 

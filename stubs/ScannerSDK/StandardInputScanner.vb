@@ -5,7 +5,17 @@ Friend Module StandardInputScanner
     Private lc_Thread As System.Threading.Thread = Nothing
     Private ReadOnly lc_Lock As New Object
 
-    Friend Sub Start()
+    ' Hands each line read to u_Handler while u_Listen is True (the scanner is enabled).
+    Friend Sub Listen(ByVal u_Handler As LineReadEventHandler, ByVal u_Listen As Boolean)
+        If u_Listen Then
+            AddHandler LineRead, u_Handler
+            Start()
+        Else
+            RemoveHandler LineRead, u_Handler
+        End If
+    End Sub
+
+    Private Sub Start()
         SyncLock lc_Lock
             If lc_Thread IsNot Nothing AndAlso lc_Thread.IsAlive Then Return
             lc_Thread = New System.Threading.Thread(AddressOf ReadLines)

@@ -43,12 +43,7 @@ Namespace Symbol.Barcode
             Set(ByVal value As Boolean)
                 If value = prp_EnableScanner Then Return
                 prp_EnableScanner = value
-                If value Then
-                    AddHandler StandardInputScanner.LineRead, AddressOf Scanned
-                    StandardInputScanner.Start()
-                Else
-                    RemoveHandler StandardInputScanner.LineRead, AddressOf Scanned
-                End If
+                StandardInputScanner.Listen(AddressOf Scanned, value)
             End Set
         End Property
 
