@@ -475,7 +475,7 @@ Public Class frm_ReleaseNote_Items
 
                 Dim AddVal As Decimal = SolraVo.Basic.Numerics.Val(Me.grid_ReleaseNote_Items.SelectedCell.Row("AmountToSell"))
                 Cursor.Current = Cursors.WaitCursor
-                Dim frm As New frm_AddAmount(AddVal, CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("Name")), CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("Unit")), CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("AmountToSell")))
+                Dim frm As New frm_AddAmount(AddVal, CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("Name")), CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("GridUnit")), CStr(Me.grid_ReleaseNote_Items.SelectedCell.Row("AmountToSell")))
                 Cursor.Current = Cursors.Default
                 Dim lc_DialogResult As DialogResult
                 lc_DialogResult = frm.ShowDialog

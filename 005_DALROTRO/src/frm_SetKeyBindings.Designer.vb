@@ -61,7 +61,6 @@ Partial Class frm_SetKeyBindings
         Me.Controls.Add(Me.btn_OK)
         Me.Controls.Add(Me.lbl_KeyCode)
         Me.Controls.Add(Me.lbl_KeyName)
-        Me.KeyPreview = True
         Me.Name = "frm_SetKeyBindings"
         Me.Text = "Nastavenie klávesu"
         Me.ResumeLayout(False)

@@ -22,6 +22,11 @@ Public Class frm_Set_StockCard_Amount
     End Sub
 
     Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click
+        On Error Resume Next
+        If CDbl(txt_AddAmount.Text) = 0 Then
+            MsgBox("Nie je možné zadať nulové množstvo.", MsgBoxStyle.Information, "OBERON PDA")
+            Exit Sub
+        End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

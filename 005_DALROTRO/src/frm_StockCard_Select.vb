@@ -17,7 +17,7 @@ Public Class frm_StockCard_Select
         ListBox1.SelectedIndex = 0
     End Sub
 
-    Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click, ListBox1.DoubleClick
+    Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click
         prp_SelectedItemIndex = ListBox1.SelectedIndex
         Me.Close()
     End Sub

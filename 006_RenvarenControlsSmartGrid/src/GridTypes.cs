@@ -84,8 +84,6 @@ namespace Renvaren.Controls.SmartGrid
             }
             set
             {
-                if (DataItem == null)
-                    throw new InvalidOperationException("The row has no bound object.");
                 PropertyInfo property = GetProperty(propertyName);
                 Type type = Nullable.GetUnderlyingType(property.PropertyType) ?? property.PropertyType;
                 object converted = value;
@@ -148,8 +146,6 @@ namespace Renvaren.Controls.SmartGrid
 
         protected override void InsertItem(int index, Column item)
         {
-            if (item == null)
-                throw new ArgumentNullException("item");
             item.Grid = m_grid;
             base.InsertItem(index, item);
             m_grid.UpdateLayout();
@@ -157,8 +153,6 @@ namespace Renvaren.Controls.SmartGrid
 
         protected override void SetItem(int index, Column item)
         {
-            if (item == null)
-                throw new ArgumentNullException("item");
             item.Grid = m_grid;
             base.SetItem(index, item);
             m_grid.UpdateLayout();

@@ -12,7 +12,7 @@ Public Class OBERONStandIn
 
     Private Class CardData
         Public IDNum As Long
-        Public Number, Name, BarCode, CashRegisterCode, Unit, ProductGroup, StockGroup, CatalogNumber, Location As String
+        Public Number, Name, BarCode, CashRegisterCode, Unit, ProductGroup As String
         Public VATRate, PriceInAction, PriceLastPurchase As Decimal
         Public Prices As Decimal()
         Public PriceInActionText, UnitIncome, UnitOutcome As String
@@ -23,33 +23,31 @@ Public Class OBERONStandIn
         Public IDNum As Long
         Public Name As String
         Public AmountEvidenceShow As Boolean
-        Public DateBegin As Date
     End Class
 
     ' A stock card in one stock: its evidence amount at the inventory's start and now, the counted (physical) amount, the mark.
     Private Class CardInStock
         Public Card As CardData
         Public Stock As StockData
-        Public EvidenceBegin, Evidence, Physical, PhysicalPrevious As Decimal
+        Public EvidenceBegin, Evidence, Physical As Decimal
         Public PhysicalIsSet, IsSelected As Boolean
     End Class
 
     Private Class FilterData
         Public ID As Integer
-        Public Text, Field, DataType As String
+        Public Text, Field As String
     End Class
 
     Private Class OrderData
         Public IDNum As Long
-        Public Number, Branch, Classification, Notice As String
+        Public Number, Branch, Classification As String
         Public DateEvidence, DateDelivery As Date
         Public Partner As DocumentBusinessPartner
         Public Items As New List(Of StockOrderItem)
     End Class
 
     Private Class DocumentData
-        Public IDNum As Long
-        Public Kind, Number, StockName, Xml As String
+        Public Kind, Number, StockName As String
         Public Items As New List(Of NoteLine)
     End Class
 
@@ -79,11 +77,9 @@ Public Class OBERONStandIn
 
     Public Sub New(ByVal dataFile As String)
         Dim root As XElement = XDocument.Load(dataFile).Root
-        Dim today As Date = Date.Today
 
         Dim version As XElement = root.Element("Version")
-        lc_Version = New VersionInfo With {.OBERONVersion = A(version, "OBERONVersion"), .OBERONVersionDate = A(version, "OBERONVersionDate"),
-                                           .InterfaceVersion = A(version, "InterfaceVersion"), .InterfaceDateChange = A(version, "InterfaceDateChange")}
+        lc_Version = New VersionInfo With {.OBERONVersion = A(version, "OBERONVersion")}
 
         For Each user As XElement In root.Element("Users").Elements("User")
             lc_Users(A(user, "Name")) = A(user, "Password")
@@ -93,33 +89,27 @@ Public Class OBERONStandIn
         lc_Company = New CompanyInfo With {.Name = A(company, "Name"), .Address_Street = A(company, "Street"), .Address_City = A(company, "City"),
                                            .Address_PostalCode = A(company, "PostalCode"), .Address_Country = A(company, "Country"),
                                            .IdentificationNumber = A(company, "IdentificationNumber"), .IdentificationNumber_TAX = A(company, "IdentificationNumberTax"),
-                                           .IdentificationNumber_VAT = A(company, "IdentificationNumberVat"), .PhoneNumber = A(company, "PhoneNumber"),
-                                           .Email = A(company, "Email"), .WebPage = A(company, "WebPage"), .Contact_Person = A(company, "ContactPerson"),
-                                           .Branch_Name = A(company, "BranchName"), .GPS_Coordinates = A(company, "GPS"),
+                                           .IdentificationNumber_VAT = A(company, "IdentificationNumberVat"),
                                            .Price_Rounding_WithVAT = CSByte(N(company, "PriceRoundingWithVAT"))}
 
         For Each branch As XElement In root.Element("Branches").Elements("Branch")
-            lc_Branches.Add(New CompanyBranch With {.BranchName = A(branch, "Name"), .Number = A(branch, "Number"), .PhoneNo = A(branch, "Phone"),
-                                                    .Email = A(branch, "Email"), .SendDocuments = A(branch, "SendDocuments") = "true",
-                                                    .Address = New AddressInfo With {.Street = A(branch, "Street"), .City = A(branch, "City"), .PostalCode = A(branch, "PostalCode")}})
+            lc_Branches.Add(New CompanyBranch With {.BranchName = A(branch, "Name")})
         Next
 
         For Each setting As XElement In root.Element("XMLCommunicationSettings").Elements("Setting")
-            lc_XmlSettings.Add(New XMLCommunicationSettings With {.IDNum = CLng(N(setting, "IDNum")), .Name = A(setting, "Name"), .Notice = A(setting, "Notice")})
+            lc_XmlSettings.Add(New XMLCommunicationSettings With {.Name = A(setting, "Name")})
         Next
 
         For Each type As XElement In root.Element("MovementDocumentTypes").Elements("Type")
-            lc_MovementTypes.Add(New MovementDocument_Type With {.Name = A(type, "Name"), .MovementType = A(type, "MovementType"), .Circulation = A(type, "Circulation"),
-                                                                 .Price_Type = CByte(N(type, "PriceType")), .Notice = A(type, "Notice")})
+            lc_MovementTypes.Add(New MovementDocument_Type With {.Name = A(type, "Name"), .MovementType = A(type, "MovementType")})
         Next
 
         For Each book As XElement In root.Element("FilterSettings").Elements("Book")
-            lc_Filters(A(book, "Name")) = book.Elements("Filter").Select(Function(f) New FilterData With {.ID = CInt(N(f, "ID")), .Text = A(f, "Text"), .Field = A(f, "Field"), .DataType = A(f, "DataType")}).ToList()
+            lc_Filters(A(book, "Name")) = book.Elements("Filter").Select(Function(f) New FilterData With {.ID = CInt(N(f, "ID")), .Text = A(f, "Text"), .Field = A(f, "Field")}).ToList()
         Next
 
         For Each stock As XElement In root.Element("Stocks").Elements("Stock")
-            lc_Stocks.Add(New StockData With {.IDNum = CLng(N(stock, "IDNum")), .Name = A(stock, "Name"), .AmountEvidenceShow = A(stock, "AmountEvidenceShow") = "true",
-                                              .DateBegin = today.AddDays(-N(stock, "InventoryDaysAgo"))})
+            lc_Stocks.Add(New StockData With {.IDNum = CLng(N(stock, "IDNum")), .Name = A(stock, "Name"), .AmountEvidenceShow = A(stock, "AmountEvidenceShow") = "true"})
         Next
 
         For Each card As XElement In root.Element("StockCards").Elements("StockCard")
@@ -127,8 +117,7 @@ Public Class OBERONStandIn
                                         .CashRegisterCode = A(card, "CashRegisterCode"), .Unit = A(card, "Unit"), .VATRate = N(card, "VATRate"),
                                         .Prices = New Decimal() {N(card, "Price1"), N(card, "Price2"), N(card, "Price3"), N(card, "Price4")},
                                         .PriceInAction = N(card, "PriceInAction"), .PriceInActionText = A(card, "PriceInActionText"),
-                                        .PriceLastPurchase = N(card, "PriceLastPurchase"), .ProductGroup = A(card, "ProductGroup"), .StockGroup = A(card, "StockGroup"),
-                                        .CatalogNumber = A(card, "CatalogNumber"), .Location = A(card, "Location"),
+                                        .PriceLastPurchase = N(card, "PriceLastPurchase"), .ProductGroup = A(card, "ProductGroup"),
                                         .UnitIncome = A(card, "UnitIncome"), .UnitIncomeCoefficient = N(card, "UnitIncomeCoefficient"),
                                         .UnitOutcome = A(card, "UnitOutcome"), .UnitOutcomeCoefficient = N(card, "UnitOutcomeCoefficient")}
             lc_Cards.Add(c)
@@ -145,18 +134,17 @@ Public Class OBERONStandIn
                                                       .IdentificationNumber = A(partner, "IdentificationNumber"), .IdentificationNumberTax = A(partner, "IdentificationNumberTax"),
                                                       .IdentificationNumberVat = A(partner, "IdentificationNumberVat"), .PhoneNumber = A(partner, "PhoneNumber"),
                                                       .Contact = A(partner, "Contact"), .Email = A(partner, "Email"), .WebPage = A(partner, "WebPage"),
-                                                      .LSPriceLevel = CByte(N(partner, "PriceLevel")), .PartnerGroups = New String() {}})
+                                                      .LSPriceLevel = CByte(N(partner, "PriceLevel"))})
         Next
 
         For Each order As XElement In root.Element("OrdersReceived").Elements("Order")
             Dim p As BusinessPartner = lc_Partners.Find(Function(x) x.IDNum = CLng(N(order, "Partner")))
             Dim o As New OrderData With {.IDNum = CLng(N(order, "IDNum")), .Number = A(order, "Number"), .Branch = A(order, "Branch"),
-                                         .Classification = A(order, "Classification"), .Notice = A(order, "Notice"),
+                                         .Classification = A(order, "Classification"),
                                          .DateEvidence = Date.Now.Date.AddDays(-N(order, "DaysAgo")).AddHours(9)}
             o.DateDelivery = o.DateEvidence.Date.AddDays(N(order, "DeliveryInDays"))
             o.Partner = New DocumentBusinessPartner With {.Name = p.Name, .Address = p.Address, .IdentificationNumber = p.IdentificationNumber,
-                                                          .IdentificationNumberTax = p.IdentificationNumberTax, .IdentificationNumberVat = p.IdentificationNumberVat,
-                                                          .PhoneNumber = p.PhoneNumber, .Email = p.Email, .Person = p.Contact, .BranchName = o.Branch}
+                                                          .IdentificationNumberTax = p.IdentificationNumberTax, .IdentificationNumberVat = p.IdentificationNumberVat, .BranchName = o.Branch}
             For Each item As XElement In order.Elements("Item")
                 Dim c As CardData = FindCard(CLng(N(item, "StockCard")))
                 Dim price As Decimal = If(A(item, "Price") = String.Empty, c.Prices(0), N(item, "Price"))
@@ -207,10 +195,7 @@ Public Class OBERONStandIn
     Private Function OrderItem(ByVal idNum As Long, ByVal stockIDNum As Long, ByVal card As CardData, ByVal amount As Decimal, ByVal price As Decimal, ByVal discount As Decimal) As StockOrderItem
         Dim priceTotal As Decimal = Math.Round(amount * price * (1D - discount / 100D), 2)
         Return New StockOrderItem With {.IDNum = idNum, .IDNum_Stock = stockIDNum, .IDNum_StockCard = card.IDNum, .Number = card.Number, .Name = card.Name,
-                                        .Unit = card.Unit, .BarCode = card.BarCode, .CashRegisterCode = card.CashRegisterCode, .VatRate = card.VATRate,
-                                        .Amount = amount, .PriceWithVATUnit = price, .DiscountPercent = discount, .PriceWithVAT = priceTotal,
-                                        .PriceWithVATWithoutDiscount = Math.Round(amount * price, 2),
-                                        .PriceWithoutVATUnit = Math.Round(price / (1D + card.VATRate / 100D), 4)}
+                                        .Unit = card.Unit, .VatRate = card.VATRate, .Amount = amount, .PriceWithVATUnit = price, .DiscountPercent = discount, .PriceWithVAT = priceTotal}
     End Function
 
     Private Shared Function Ok(Of T As New)(ByVal data As Object) As T
@@ -233,10 +218,10 @@ Public Class OBERONStandIn
 
 #Region "FILTERS"
 
-    ' Records of a book that pass the filters the client sent (only filters with FilterTypeID given count), then the page asked for.
+    ' Records of a book that pass all the filters the client sent (only filters with FilterTypeID given count), at most LimitItems of them.
     ' field(record, fieldName) gives the record's value of a filter's field. Returns Nothing (and a message) for an unknown filter type.
     Private Function ApplyFilters(Of T)(ByVal records As IEnumerable(Of T), ByVal filters As BookFilters, ByVal bookName As String,
-                                        ByVal field As Func(Of T, String, String), ByRef message As String, ByRef pageCount As Integer) As List(Of T)
+                                        ByVal field As Func(Of T, String, String), ByRef message As String) As List(Of T)
         Dim active As New List(Of KeyValuePair(Of FilterItem, FilterData))
         If filters IsNot Nothing AndAlso filters.Filters IsNot Nothing Then
             For Each item As FilterItem In filters.Filters
@@ -251,23 +236,13 @@ Public Class OBERONStandIn
             Next
         End If
 
-        Dim joinOr As Boolean = filters IsNot Nothing AndAlso filters.ConditionJoinTypeSpecified AndAlso filters.ConditionJoinType = Filterenm_ConditionMergeTypes.OR
-        Dim found As List(Of T) = records.Where(Function(r) active.Count = 0 OrElse
-                                                    If(joinOr, active.Any(Function(f) Matches(f.Key, f.Value, field(r, f.Value.Field))),
-                                                               active.All(Function(f) Matches(f.Key, f.Value, field(r, f.Value.Field))))).ToList()
-
-        pageCount = 1
-        If filters IsNot Nothing AndAlso filters.LimitItemsSpecified AndAlso filters.LimitItems > 0 Then
-            Dim page As Integer = If(filters.PageIndexSpecified AndAlso filters.PageIndex > 1, filters.PageIndex, 1)
-            pageCount = Math.Max(1, CInt(Math.Ceiling(found.Count / filters.LimitItems)))
-            found = found.Skip((page - 1) * filters.LimitItems).Take(filters.LimitItems).ToList()
-        End If
+        Dim found As List(Of T) = records.Where(Function(r) active.All(Function(f) Matches(f.Key, f.Value, field(r, f.Value.Field)))).ToList()
+        If filters IsNot Nothing AndAlso filters.LimitItemsSpecified AndAlso filters.LimitItems > 0 Then found = found.Take(filters.LimitItems).ToList()
         Return found
     End Function
 
     Private Shared Function Matches(ByVal item As FilterItem, ByVal type As FilterData, ByVal value As String) As Boolean
         Dim value1 As String = If(item.Value1, String.Empty).Trim()
-        Dim value2 As String = If(item.Value2, String.Empty).Trim()
         value = If(value, String.Empty)
 
         ' "Posledných počet dní": the record is at most Value1 days old (value = the record's age in days).
@@ -277,26 +252,12 @@ Public Class OBERONStandIn
             Return CDec(value) <= days
         End If
 
-        Dim condition As enm_ConditionTypes = If(item.ConditionTypeSpecified, item.ConditionType, enm_ConditionTypes.None)
         ' Bar codes: a card may have several, kept as code|code; the client searches for |code| with Contains.
-        If type.Field = "BarCode" Then
-            If condition = enm_ConditionTypes.Contains OrElse condition = enm_ConditionTypes.NotContains Then value = "|" & value & "|"
-            If condition = enm_ConditionTypes.IsEqual Then Return value.Split("|"c).Any(Function(code) code = value1.Trim("|"c))
-        End If
+        If type.Field = "BarCode" Then value = "|" & value & "|"
 
-        Dim lowerValue As String = value.ToLower(CultureInfo.InvariantCulture)
-        Dim lower1 As String = value1.ToLower(CultureInfo.InvariantCulture)
-        Select Case condition
+        Select Case If(item.ConditionTypeSpecified, item.ConditionType, enm_ConditionTypes.None)
             Case enm_ConditionTypes.IsEqual : Return Compare(value, value1) = 0
-            Case enm_ConditionTypes.NotEqual : Return Compare(value, value1) <> 0
-            Case enm_ConditionTypes.Contains : Return lowerValue.Contains(lower1)
-            Case enm_ConditionTypes.NotContains : Return Not lowerValue.Contains(lower1)
-            Case enm_ConditionTypes.StartsWith : Return lowerValue.StartsWith(lower1)
-            Case enm_ConditionTypes.EndsWith : Return lowerValue.EndsWith(lower1)
-            Case enm_ConditionTypes.IsGreater : Return Compare(value, value1) > 0
-            Case enm_ConditionTypes.IsSmaller : Return Compare(value, value1) < 0
-            Case enm_ConditionTypes.InRange : Return Compare(value, value1) >= 0 AndAlso Compare(value, value2) <= 0
-            Case enm_ConditionTypes.NotInRange : Return Compare(value, value1) < 0 OrElse Compare(value, value2) > 0
+            Case enm_ConditionTypes.Contains : Return value.ToLower(CultureInfo.InvariantCulture).Contains(value1.ToLower(CultureInfo.InvariantCulture))
             Case Else : Return True
         End Select
     End Function
@@ -358,7 +319,7 @@ Public Class OBERONStandIn
     End Function
 
     Public Function GetStock_StockOrStockGroups() As ResultValueOfArrayOfStockOrStockGroupWzKyX03Q
-        Return Ok(Of ResultValueOfArrayOfStockOrStockGroupWzKyX03Q)(lc_Stocks.Select(Function(s) New StockOrStockGroup With {.Name = s.Name, .Flag = 0}).ToArray())
+        Return Ok(Of ResultValueOfArrayOfStockOrStockGroupWzKyX03Q)(lc_Stocks.Select(Function(s) New StockOrStockGroup With {.Name = s.Name}).ToArray())
     End Function
 
     Public Function GetXMLCommunicationSettings() As ResultValueOfArrayOfXMLCommunicationSettingsWzKyX03Q
@@ -387,12 +348,8 @@ Public Class OBERONStandIn
         If Not bookSpecified OrElse Not lc_Filters.ContainsKey(book.ToString()) Then
             Return Fail(Of ResultValueOfBookFilterSettingsWzKyX03Q)("Kniha '" & book.ToString() & "' nemá nastavenia filtrov.")
         End If
-        Dim types As BookFiltersItemType() = lc_Filters(book.ToString()).Select(Function(f) New BookFiltersItemType With {
-            .ID = f.ID, .Text = f.Text, .DataType = If(f.DataType = "Integer", enm_DataTypes.Integer, enm_DataTypes.String),
-            .ConditionTypes = If(f.Field = "LastDays",
-                                 New EnumItem() {New EnumItem With {.ID = CInt(enm_ConditionTypes.None).ToString(), .Text = "None"}},
-                                 {enm_ConditionTypes.IsEqual, enm_ConditionTypes.NotEqual, enm_ConditionTypes.Contains, enm_ConditionTypes.NotContains, enm_ConditionTypes.StartsWith, enm_ConditionTypes.EndsWith}.Select(Function(c) New EnumItem With {.ID = CInt(c).ToString(), .Text = c.ToString()}).ToArray())}).ToArray()
-        Return Ok(Of ResultValueOfBookFilterSettingsWzKyX03Q)(New BookFilterSettings With {.FilterTypes = types, .SupportsPagination = True})
+        Dim types As BookFiltersItemType() = lc_Filters(book.ToString()).Select(Function(f) New BookFiltersItemType With {.ID = f.ID, .Text = f.Text}).ToArray()
+        Return Ok(Of ResultValueOfBookFilterSettingsWzKyX03Q)(New BookFilterSettings With {.FilterTypes = types})
     End Function
 
 #End Region
@@ -401,9 +358,7 @@ Public Class OBERONStandIn
 
     Public Function GetBusinessPartners(ByVal filters As BookFilters) As ResultValueOfArrayOfBusinessPartnerWzKyX03Q
         Dim message As String = Nothing
-        Dim pageCount As Integer
-        Dim found As List(Of BusinessPartner) = ApplyFilters(lc_Partners, filters, "BusinessPartners",
-                                                             Function(p, field) If(field = "IdentificationNumber", p.IdentificationNumber, p.Name), message, pageCount)
+        Dim found As List(Of BusinessPartner) = ApplyFilters(lc_Partners, filters, "BusinessPartners", Function(p, field) p.Name, message)
         If found Is Nothing Then Return Fail(Of ResultValueOfArrayOfBusinessPartnerWzKyX03Q)(message)
         Return Ok(Of ResultValueOfArrayOfBusinessPartnerWzKyX03Q)(found.ToArray())
     End Function
@@ -413,14 +368,11 @@ Public Class OBERONStandIn
 #Region "STOCK CARDS"
 
     Private Function PriceValues(ByVal card As CardData, ByVal priceLevel As Integer) As StockCardPriceValues
-        Dim withoutVAT As Func(Of Decimal, Decimal) = Function(price) Math.Round(price / (1D + card.VATRate / 100D), 4)
         ' The promotion price counts only where it is below the price of the client's price level.
         Dim inAction As Decimal = If(card.PriceInAction > 0D AndAlso card.PriceInAction < card.Prices(priceLevel - 1), card.PriceInAction, 0D)
         Return New StockCardPriceValues With {
             .PriceWithVAT1 = card.Prices(0), .PriceWithVAT2 = card.Prices(1), .PriceWithVAT3 = card.Prices(2), .PriceWithVAT4 = card.Prices(3),
-            .PriceWithoutVAT1 = withoutVAT(card.Prices(0)), .PriceWithoutVAT2 = withoutVAT(card.Prices(1)),
-            .PriceWithoutVAT3 = withoutVAT(card.Prices(2)), .PriceWithoutVAT4 = withoutVAT(card.Prices(3)),
-            .VATRate = CByte(card.VATRate), .PriceInActionWithVAT = inAction, .PriceInActionWithoutVAT = withoutVAT(inAction),
+            .VATRate = CByte(card.VATRate), .PriceInActionWithVAT = inAction,
             .PriceInActionText = If(inAction > 0D, card.PriceInActionText, String.Empty),
             .PriceLastPurchase = card.PriceLastPurchase, .PriceSupply = card.PriceLastPurchase}
     End Function
@@ -440,19 +392,14 @@ Public Class OBERONStandIn
         Dim level As Integer = PriceLevel(listArgs.Price_LevelSpecified, listArgs.Price_Level, listArgs.BusinessPartnerIDNumSpecified, listArgs.BusinessPartnerIDNum)
 
         Dim message As String = Nothing
-        Dim pageCount As Integer
         Dim found As List(Of CardInStock) = ApplyFilters(lc_CardsInStocks.Where(Function(s) s.Stock Is stock), filters, "StockCardsInventory",
-                                                         Function(s, field) CardField(s.Card, field), message, pageCount)
+                                                         Function(s, field) CardField(s.Card, field), message)
         If found Is Nothing Then Return Fail(Of ResultValueOfStockCardInventoryDataWzKyX03Q)(message)
 
         Dim items As StockCardInventoryItem() = found.Select(Function(s) New StockCardInventoryItem With {
             .IDNum = s.Card.IDNum, .CardNumber = s.Card.Number, .Name = s.Card.Name, .BarCode = s.Card.BarCode, .CashRegisterCode = s.Card.CashRegisterCode,
-            .CatalogNumber = s.Card.CatalogNumber, .Location = s.Card.Location, .ProductGroup = s.Card.ProductGroup, .StockGroup = s.Card.StockGroup,
-            .StockIDNum = s.Stock.IDNum, .StockName = s.Stock.Name, .Unit = s.Card.Unit,
-            .AmountEvidence = s.EvidenceBegin, .AmountEvidenceActual = s.Evidence,
-            .AmountPhysical = s.Physical, .AmountPhysicalIsSet = s.PhysicalIsSet, .AmountPhysicalPrevious = s.PhysicalPrevious,
-            .AmountDeficit = If(s.PhysicalIsSet, Math.Max(0D, s.EvidenceBegin - s.Physical), 0D),
-            .AmountSurplus = If(s.PhysicalIsSet, Math.Max(0D, s.Physical - s.EvidenceBegin), 0D),
+            .ProductGroup = s.Card.ProductGroup, .StockIDNum = s.Stock.IDNum, .Unit = s.Card.Unit,
+            .AmountEvidence = s.EvidenceBegin, .AmountEvidenceActual = s.Evidence, .AmountPhysical = s.Physical, .AmountPhysicalIsSet = s.PhysicalIsSet,
             .IsSelected = s.IsSelected,
             .Unit_Calculation = s.Card.UnitIncome <> String.Empty OrElse s.Card.UnitOutcome <> String.Empty,
             .Unit_Income = s.Card.UnitIncome, .Unit_Income_Coefficient = s.Card.UnitIncomeCoefficient,
@@ -460,8 +407,7 @@ Public Class OBERONStandIn
             .PriceValues = PriceValues(s.Card, level)}).ToArray()
 
         Return Ok(Of ResultValueOfStockCardInventoryDataWzKyX03Q)(New StockCardInventoryData With {
-            .Items = items, .StockName = stock.Name, .AmountEvidenceShow = stock.AmountEvidenceShow, .DateBegin = stock.DateBegin.ToString("dd.MM.yyyy"),
-            .PageIndex = If(filters IsNot Nothing AndAlso filters.PageIndexSpecified AndAlso filters.PageIndex > 1, filters.PageIndex, 1), .PageCount = pageCount})
+            .Items = items, .AmountEvidenceShow = stock.AmountEvidenceShow})
     End Function
 
     ' Sets (AmountPhysicalIsSet) or clears the counted amount of the card in the stock.
@@ -473,7 +419,6 @@ Public Class OBERONStandIn
         Dim s As CardInStock = lc_CardsInStocks.Find(Function(x) x.Stock Is stock AndAlso x.Card.IDNum = item.IDNum)
         If s Is Nothing Then Return Fail(Of ResultValueOfstring)("Skladová karta s IDNum " & item.IDNum & " nie je v sklade '" & stock.Name & "'.")
 
-        s.PhysicalPrevious = s.Physical
         If item.AmountPhysicalIsSet Then
             s.Physical = item.AmountPhysical
             s.PhysicalIsSet = True
@@ -493,8 +438,8 @@ Public Class OBERONStandIn
         Dim inStock As List(Of CardInStock) = lc_CardsInStocks.FindAll(Function(s) s.Stock Is stock)
 
         Select Case arg.SelectionType
-            Case StockCardsSelectionArgenm_StockCardsSelectionTypes.SelectAll, StockCardsSelectionArgenm_StockCardsSelectionTypes.UnSelectAll
-                inStock.ForEach(Sub(s) s.IsSelected = (arg.SelectionType = StockCardsSelectionArgenm_StockCardsSelectionTypes.SelectAll))
+            Case StockCardsSelectionArgenm_StockCardsSelectionTypes.UnSelectAll
+                inStock.ForEach(Sub(s) s.IsSelected = False)
             Case Else
                 Dim s As CardInStock = inStock.Find(Function(x) arg.StockCardIDNumSpecified AndAlso x.Card.IDNum = arg.StockCardIDNum)
                 If s Is Nothing Then Return Fail(Of ResultValueOfint)("Skladová karta s IDNum " & arg.StockCardIDNum & " nie je v sklade '" & stock.Name & "'.")
@@ -538,8 +483,7 @@ Public Class OBERONStandIn
 
     Private Function RecordResult(ByVal documents As List(Of DocumentData), ByVal kind As String) As ResultValueOfRecordBaseInfoWzKyX03Q
         Dim numbers As String = String.Join(", ", documents.Select(Function(d) d.Number))
-        Return Ok(Of ResultValueOfRecordBaseInfoWzKyX03Q)(New RecordBaseInfo With {.IDNum = documents(documents.Count - 1).IDNum, .Value = numbers,
-                                                                                   .Info = kind & " " & numbers, .GUID = Guid.NewGuid().ToString()})
+        Return Ok(Of ResultValueOfRecordBaseInfoWzKyX03Q)(New RecordBaseInfo With {.Value = numbers, .Info = kind & " " & numbers})
     End Function
 
     Private Shared Function RecordFailure(ByVal description As String) As ResultValueOfRecordBaseInfoWzKyX03Q
@@ -573,7 +517,7 @@ Public Class OBERONStandIn
                 Return RecordFailure("Druh skladového pohybu '" & typeName & "' neexistuje alebo nie je " & If(incoming, "príjmový.", "výdajový."))
             End If
 
-            Dim document As New DocumentData With {.Kind = kind, .StockName = stock.Name, .Xml = xmlData}
+            Dim document As New DocumentData With {.Kind = kind, .StockName = stock.Name}
             For Each item As XElement In record.Elements("Items").Elements("Item")
                 Dim cardText As String = Text(item, "IDNum_Stock_Card")
                 If cardText = String.Empty Then Continue For
@@ -599,7 +543,6 @@ Public Class OBERONStandIn
                 CardIn(stock, line.Card).Evidence += If(incoming, line.Amount, -line.Amount)
                 If line.OrderItem IsNot Nothing Then line.OrderItem.AmountDelivered += line.Amount
             Next
-            document.IDNum = lc_Documents.Count + 1
             document.Number = If(incoming, "PR", "VY") & "-" & (lc_Documents.Where(Function(d) d.Kind = kind).Count() + 1).ToString("0000")
             lc_Documents.Add(document)
         Next
@@ -624,7 +567,7 @@ Public Class OBERONStandIn
         For Each record As XElement In records
             Dim company As XElement = record.Element("Company")
             Dim address As XElement = If(company Is Nothing, Nothing, company.Element("Address_Residence"))
-            Dim o As New OrderData With {.Branch = branch, .Classification = Text(record, "Document_Classification"), .Notice = Text(record, "Notice"), .DateEvidence = Date.Now}
+            Dim o As New OrderData With {.Branch = branch, .Classification = Text(record, "Document_Classification"), .DateEvidence = Date.Now}
             o.Partner = New DocumentBusinessPartner With {.Name = Text(company, "Name"), .IdentificationNumber = Text(company, "IdentificationNumber"),
                                                           .IdentificationNumberTax = Text(company, "IdentificationNumber_Tax"), .IdentificationNumberVat = Text(company, "IdentificationNumber_VAT"),
                                                           .BranchName = branch, .Address = New AddressInfo With {.Street = Text(address, "Street_Name_Full"), .PostalCode = Text(address, "Postal_Code"), .City = Text(address, "City")}}
@@ -651,7 +594,7 @@ Public Class OBERONStandIn
             o.IDNum = lc_Orders.Select(Function(x) x.IDNum).DefaultIfEmpty(0L).Max() + 1
             o.Number = "OP-" & (lc_Orders.Count + 1).ToString("0000")
             lc_Orders.Add(o)
-            documents.Add(New DocumentData With {.IDNum = o.IDNum, .Number = o.Number, .Kind = "Objednávka", .Xml = XMLData})
+            documents.Add(New DocumentData With {.Number = o.Number, .Kind = "Objednávka"})
         Next
         Return RecordResult(documents, "Objednávka")
     End Function
@@ -668,29 +611,18 @@ Public Class OBERONStandIn
 
     Private Shared Function OrderOut(ByVal o As OrderData, ByVal withItems As Boolean) As StockOrder
         Dim total As Decimal = o.Items.Sum(Function(i) i.PriceWithVAT)
-        Return New StockOrder With {.IDNum = o.IDNum, .Number = o.Number, .OrderState = OrderState(o), .DocumentType = "Objednávka prijatá",
-                                    .Document_Classification = o.Classification, .Notice = o.Notice, .NumberExternal = String.Empty,
+        Return New StockOrder With {.IDNum = o.IDNum, .Number = o.Number, .OrderState = OrderState(o), .Document_Classification = o.Classification,
                                     .DateEvidence = o.DateEvidence.ToString("dd.MM.yyyy HH:mm:ss"), .DateDelivery = o.DateDelivery.ToString("dd.MM.yyyy HH:mm:ss"),
-                                    .DateReservation = String.Empty, .BusinessPartner = o.Partner,
-                                    .Prices = New DocumentPrices With {.PriceTotal = total, .PriceToPay = total, .VATRateLower = 10, .VATRateUpper = 20},
+                                    .BusinessPartner = o.Partner, .Prices = New DocumentPrices With {.PriceTotal = total},
                                     .Items = If(withItems, o.Items.ToArray(), Nothing)}
     End Function
 
-    ' Orders (newest first) that pass the filters: "Posledných počet dní" (age in days), "Prevádzka" (branch), number, customer.
+    ' Orders (newest first) that pass the filters: "Posledných počet dní" (age in days), "Prevádzka" (branch).
     ' Completed orders are listed too; the app hides them unless it is set to show them.
     Public Function GetStock_OrdersReceived(ByVal filters As BookFilters) As ResultValueOfArrayOfStockOrderWzKyX03Q
         Dim message As String = Nothing
-        Dim pageCount As Integer
         Dim found As List(Of OrderData) = ApplyFilters(lc_Orders.OrderByDescending(Function(o) o.DateEvidence), filters, "OrdersIssued",
-                                                       Function(o, field)
-                                                           Select Case field
-                                                               Case "LastDays" : Return (Date.Today - o.DateEvidence.Date).Days.ToString()
-                                                               Case "Branch" : Return o.Branch
-                                                               Case "Number" : Return o.Number
-                                                               Case "PartnerName" : Return o.Partner.Name
-                                                               Case Else : Return String.Empty
-                                                           End Select
-                                                       End Function, message, pageCount)
+                                                       Function(o, field) If(field = "LastDays", (Date.Today - o.DateEvidence.Date).Days.ToString(), o.Branch), message)
         If found Is Nothing Then Return Fail(Of ResultValueOfArrayOfStockOrderWzKyX03Q)(message)
         Return Ok(Of ResultValueOfArrayOfStockOrderWzKyX03Q)(found.Select(Function(o) OrderOut(o, False)).ToArray())
     End Function

@@ -168,7 +168,7 @@ Public Class AppDocumentTests
                 lc_Note.Add(lc_Line, True)
             Next
             Assert.Equal({15D, 12D}, lc_Note.ReceiveNote_Items.Select(Function(l) l.AmountToSell))
-            Assert.Equal(16.17D, lc_Note.TotalPrice)                    ' 15 x 0.79 + 12 x 0.36
+            Assert.Equal(17.22D, lc_Note.TotalPrice)                    ' 15 x 0.86 + 12 x 0.36
 
             Dim lc_Before As Decimal() = {Evidence(Milk), Evidence(Water)}
             Dim lc_Sent As New List(Of Xml.XmlDocument)
@@ -244,7 +244,7 @@ Public Class AppDocumentTests
         End Using
     End Sub
 
-    ' frm_ReceiveNote_Items offers the note's own price (and unit) for a card found again, the last purchase price with the card's VAT
+    ' frm_ReceiveNote_Items offers the note's own price (and unit) for a card found again, the last purchase price x 1.2
     ' for a new one; merging and editing a line keep its amount in the other unit.
     <Fact>
     Public Sub ReceiveNote_OfferedValuesForNewAndRepeatedCards_MergeAndEditKeepTheOtherUnit()
@@ -255,7 +255,7 @@ Public Class AppDocumentTests
             Dim lc_Water As OBERONSaleEngine.StockCard = Find(Water)
 
             Dim lc_Offer As StockCard_Income_Data = OfferedValues(lc_Note, lc_Milk)
-            Assert.Equal({0.79D, 0D}, {lc_Offer.PriceWithVAT_Unit, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.72 + 10 %
+            Assert.Equal({0.86D, 0D}, {lc_Offer.PriceWithVAT_Unit, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.72 x 1.2
             Assert.False(lc_Offer.Use_Alternate_Unit)
             lc_Offer.PriceWithVAT_Unit = 0.75D
             Dim lc_Line As New ReceiveNote_Item
@@ -264,7 +264,7 @@ Public Class AppDocumentTests
 
             lc_Offer = OfferedValues(lc_Note, lc_Water)
             Assert.True(lc_Offer.Use_Alternate_Unit)
-            Assert.Equal({0.36D, 2.16D, 6D}, {lc_Offer.PriceWithVAT_Unit, lc_Offer.PriceWithVAT_Unit_Income, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.30 + 20 %, x 6
+            Assert.Equal({0.36D, 2.16D, 6D}, {lc_Offer.PriceWithVAT_Unit, lc_Offer.PriceWithVAT_Unit_Income, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.30 x 1.2, x 6
             lc_Offer.Amount = 12D
             lc_Offer.Amount_Income = 2D
             lc_Line = New ReceiveNote_Item

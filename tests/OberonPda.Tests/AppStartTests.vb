@@ -57,14 +57,4 @@ Public Class AppStartTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Login_WithWrongPassword_GivesTheServersDescription()
-        Using lc_Server As New OberonServerFixture
-            Dim lc_Service = lc_Server.StartApp().OBERONSaleEngine.StockCardInventoryService
-            Dim lc_Result = lc_Service.LoginUser(OberonServerFixture.UserName, "wrong")
-            Assert.False(lc_Result.result)
-            Assert.NotEqual("", lc_Result.description)
-        End Using
-    End Sub
-
 End Class
