@@ -178,7 +178,6 @@ Public Class frm_Order_Items
     Public Shared ReadOnly Property GetPath() As String
         Get
             Dim lc_Path As String
-            lc_Path = GetExecutingAssembly().GetName.CodeBase
             lc_Path = AppConfiguration.GetPath
             Return lc_Path
         End Get

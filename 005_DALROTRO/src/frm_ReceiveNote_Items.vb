@@ -223,10 +223,7 @@ Public Class frm_ReceiveNote_Items
 
     Public Shared ReadOnly Property GetPath() As [String]
         Get
-            Dim iFullLen As Integer
             Dim res As String
-            res = [Assembly].GetExecutingAssembly().GetName().CodeBase
-            iFullLen = res.LastIndexOf("\")
             res = AppConfiguration.GetPath
             Return res.ToString()
         End Get

@@ -202,8 +202,7 @@ Public Class frm_ReleaseNote_Items
 
     Public Shared ReadOnly Property GetPath() As String
         Get
-            Dim lc_Path As String = System.Reflection.Assembly.GetExecutingAssembly.GetName.CodeBase
-            lc_Path = AppConfiguration.GetPath
+            Dim lc_Path As String = AppConfiguration.GetPath
             Return lc_Path
         End Get
     End Property

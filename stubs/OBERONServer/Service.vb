@@ -47,7 +47,8 @@ Public Class OBERONStandIn
     End Class
 
     Private Class DocumentData
-        Public Kind, Number, StockName As String
+        Public Kind, Number As String
+        Public Stock As StockData
         Public Items As New List(Of NoteLine)
     End Class
 
@@ -481,8 +482,8 @@ Public Class OBERONStandIn
         Return records
     End Function
 
-    Private Function RecordResult(ByVal documents As List(Of DocumentData), ByVal kind As String) As ResultValueOfRecordBaseInfoWzKyX03Q
-        Dim numbers As String = String.Join(", ", documents.Select(Function(d) d.Number))
+    Private Function RecordResult(ByVal documentNumbers As IEnumerable(Of String), ByVal kind As String) As ResultValueOfRecordBaseInfoWzKyX03Q
+        Dim numbers As String = String.Join(", ", documentNumbers)
         Return Ok(Of ResultValueOfRecordBaseInfoWzKyX03Q)(New RecordBaseInfo With {.Value = numbers, .Info = kind & " " & numbers})
     End Function
 
@@ -517,7 +518,7 @@ Public Class OBERONStandIn
                 Return RecordFailure("Druh skladového pohybu '" & typeName & "' neexistuje alebo nie je " & If(incoming, "príjmový.", "výdajový."))
             End If
 
-            Dim document As New DocumentData With {.Kind = kind, .StockName = stock.Name}
+            Dim document As New DocumentData With {.Kind = kind, .Stock = stock}
             For Each item As XElement In record.Elements("Items").Elements("Item")
                 Dim cardText As String = Text(item, "IDNum_Stock_Card")
                 If cardText = String.Empty Then Continue For
@@ -538,15 +539,14 @@ Public Class OBERONStandIn
         Next
 
         For Each document As DocumentData In documents
-            Dim stock As StockData = FindStock(document.StockName)
             For Each line As NoteLine In document.Items
-                CardIn(stock, line.Card).Evidence += If(incoming, line.Amount, -line.Amount)
+                CardIn(document.Stock, line.Card).Evidence += If(incoming, line.Amount, -line.Amount)
                 If line.OrderItem IsNot Nothing Then line.OrderItem.AmountDelivered += line.Amount
             Next
             document.Number = If(incoming, "PR", "VY") & "-" & (lc_Documents.Where(Function(d) d.Kind = kind).Count() + 1).ToString("0000")
             lc_Documents.Add(document)
         Next
-        Return RecordResult(documents, kind)
+        Return RecordResult(documents.Select(Function(d) d.Number), kind)
     End Function
 
     ' An order from the PDA becomes an open received order (listed by GetStock_OrdersReceived) of the given company branch.
@@ -589,14 +589,12 @@ Public Class OBERONStandIn
             orders.Add(o)
         Next
 
-        Dim documents As New List(Of DocumentData)
         For Each o As OrderData In orders
             o.IDNum = lc_Orders.Select(Function(x) x.IDNum).DefaultIfEmpty(0L).Max() + 1
             o.Number = "OP-" & (lc_Orders.Count + 1).ToString("0000")
             lc_Orders.Add(o)
-            documents.Add(New DocumentData With {.Number = o.Number, .Kind = "Objednávka"})
         Next
-        Return RecordResult(documents, "Objednávka")
+        Return RecordResult(orders.Select(Function(o) o.Number), "Objednávka")
     End Function
 
 #End Region
