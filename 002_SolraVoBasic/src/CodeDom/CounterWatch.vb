@@ -144,7 +144,7 @@ Namespace CodeDom
                 TimeToString = t1.ToString("mm:ss")
             Else
                 t2 = t2.AddMilliseconds(tTime)
-                TimeToString = t2.ToString("HH:mm:ss")
+                TimeToString = (tTime \ 3600000).ToString("00") & t2.ToString(":mm:ss")
             End If
         End Function
 
@@ -159,7 +159,8 @@ Namespace CodeDom
             If u_IgnoreIfExists Then
                 For loglv_IDX = 0 To CounterWatchItemList.Count - 1
                     If CounterWatchItemList.Item(loglv_IDX).Description = u_ErrorDescription And
-                       CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber Then
+                       CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber And
+                       CounterWatchItemList.Item(loglv_IDX).Type = cls_CounterWatchItem.enm_CounterWatchItemType.Error Then
                         Exit Sub
                     End If
                 Next
@@ -187,7 +188,8 @@ Namespace CodeDom
             If u_IgnoreIfExists Then
                 For loglv_IDX = 0 To CounterWatchItemList.Count - 1
                     If CounterWatchItemList.Item(loglv_IDX).Description = u_ErrorDescription And
-                       CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber Then
+                       CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber And
+                       CounterWatchItemList.Item(loglv_IDX).Type = cls_CounterWatchItem.enm_CounterWatchItemType.Error Then
                         Exit Sub
                     End If
                 Next
@@ -216,7 +218,8 @@ Namespace CodeDom
             If u_IgnoreIfExists Then
                 For loglv_IDX = 0 To CounterWatchItemList.Count - 1
                     If CounterWatchItemList.Item(loglv_IDX).Description = u_WarningDescription And
-                           CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber Then
+                           CounterWatchItemList.Item(loglv_IDX).ErrorNumber = u_ErrorNumber And
+                           CounterWatchItemList.Item(loglv_IDX).Type = cls_CounterWatchItem.enm_CounterWatchItemType.Warning Then
                         Exit Sub
                     End If
                 Next
