@@ -131,6 +131,7 @@ Namespace DateAndTime
             If (elements.Length = 3) Then
                 Err.Clear()
                 dateValue = DateSerial(Val(Of Integer)(elements(2)), Val(Of Integer)(elements(1)), Val(Of Integer)(elements(0)))
+                If (dateValue.Day <> Val(Of Integer)(elements(0)) OrElse dateValue.Month <> Val(Of Integer)(elements(1))) Then Return Nothing
             Else
                 Return Nothing
             End If
