@@ -227,7 +227,7 @@ Namespace Exceptions
                         If .ExceptionData <> String.Empty Then
                             nbase.AppendChild(xd.CreateCDataSection(.ExceptionData))
                         End If
-                        If .CallStack <> .CallStack Then
+                        If .CallStack <> String.Empty Then
                             nbase.AppendChild(xd.CreateCDataSection(.CallStack))
                         End If
                     End With
@@ -255,7 +255,7 @@ Namespace Exceptions
                                 n2.SetAttribute("Description", "") ' prazdny popis
                             End If
                             If exi.Tag IsNot Nothing Then
-                                nbase.SetAttribute("Tag", exi.Tag.ToString)
+                                n2.SetAttribute("Tag", exi.Tag.ToString)
                             End If
                             If exi.ExceptionData <> String.Empty Then
                                 n2.AppendChild(xd.CreateCDataSection(exi.ExceptionData))
@@ -273,7 +273,7 @@ Namespace Exceptions
                 Return xd
             End Function
 
-            Public Overloads Function ToString() As String
+            Public Overrides Function ToString() As String
                 ' vystup vo forme stringu (celeho strack tree inner exceptionov, s odstranenim duplicit toho isteho hlasenia pri inners exceptions ...
                 On Error Resume Next
                 Dim sb As StringBuilder = New StringBuilder
