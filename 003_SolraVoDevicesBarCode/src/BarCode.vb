@@ -98,9 +98,10 @@ Public Class BarCode
 
         If u_InitializeMode = mod_BarCode.enm_InitializeMode.Open Or u_InitializeMode = mod_BarCode.enm_InitializeMode.InitializeAndOpen Then
 
-            If Not urf_BarCode Is Nothing Then urf_BarCode.Open()
+            Dim lcOpened As Boolean = True
+            If Not urf_BarCode Is Nothing Then lcOpened = urf_BarCode.Open()
 
-            If Err.Number <> 0 Then
+            If Err.Number <> 0 OrElse Not lcOpened Then
                 MsgBox("Chyba pri otvorení komunikácie so snímačom čiarových kódov." & vbCrLf & vbCrLf & _
                        Err.Description, MsgBoxStyle.Critical)
                 Exit Function
