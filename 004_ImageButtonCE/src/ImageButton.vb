@@ -93,6 +93,8 @@ Public Class ImageButton
         picMain.Image = lcNormalImage
         picMain.Transarency_Transform = Transarency_Transform
         picMain.Refresh()
-        RaiseEvent Click()
+        If e.Button = System.Windows.Forms.MouseButtons.Left AndAlso picMain.ClientRectangle.Contains(e.Location) Then
+            RaiseEvent Click()
+        End If
     End Sub
 End Class
