@@ -31,6 +31,7 @@ Public Class S_PictureBox
         If lc_TransparencyColor = Nothing AndAlso Me.Image IsNot Nothing Then
             Dim x As New Drawing.Bitmap(Me.Image)
             Me.lc_TransparencyColor = x.GetPixel(Me.Transarency_Point.X, Me.Transarency_Point.Y)
+            x.Dispose()
             x = Nothing
         End If
 
@@ -42,6 +43,7 @@ Public Class S_PictureBox
         imgAttrib.SetColorKey(Me.lc_TransparencyColor, Me.lc_TransparencyColor)
         Dim rect As New Drawing.Rectangle(0, 0, Me.Image.Width, Me.Image.Height)
         e.Graphics.DrawImage(Me.Image, rect, 0, 0, Me.Image.Width, Me.Image.Height, Drawing.GraphicsUnit.Pixel, imgAttrib)
+        imgAttrib.Dispose()
     End Sub
 
 End Class
