@@ -116,6 +116,10 @@ Public Class AppEngine : Implements IDisposable
 
             On Error Resume Next
 
+            Me.disposedValue = True
+            lc_Thread_Read.Abort()
+            lc_Thread_Read.Join()
+
             If Not prp_OBERONSaleEngine Is Nothing Then
                 prp_OBERONSaleEngine.Dispose()
                 prp_OBERONSaleEngine = Nothing
@@ -125,8 +129,6 @@ Public Class AppEngine : Implements IDisposable
                 prp_AppConfiguration.Dispose()
                 prp_AppConfiguration = Nothing
             End If
-
-            lc_Thread_Read.Abort()
 
         End If
         Me.disposedValue = True
