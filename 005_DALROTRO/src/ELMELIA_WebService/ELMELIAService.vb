@@ -21,7 +21,7 @@ Namespace OBERON_WebService
             MyBase.New()
 
             Url = "http://203.0.113.47:21003/data"
-            Timeout = 8000
+            Timeout = u_Timeout
         End Sub
 
         Public Property UserData As String
@@ -55,7 +55,7 @@ Namespace OBERON_WebService
                 End If
                 Return response
             Catch ex As Exception
-                Return Nothing
+                Throw
             End Try
         End Function
 
