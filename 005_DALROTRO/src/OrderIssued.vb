@@ -102,15 +102,15 @@ Public Class OrderIssued : Implements ICollection(Of cls_Order)
 
     Public Function Remove(ByVal item As cls_Order) As Boolean Implements System.Collections.Generic.ICollection(Of cls_Order).Remove
         Try
-            item.Dispose()
             Dim x = lc_Orders.Remove(item)
 
             If x Then
                 Try
-                    on_ItemChange(enm_Action.Delete, Nothing)
+                    on_ItemChange(enm_Action.Delete, item)
                 Catch ex As Exception
                     'Nothing
                 End Try
+                item.Dispose()
             End If
 
             Return x
