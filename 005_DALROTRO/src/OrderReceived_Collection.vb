@@ -216,15 +216,14 @@ Public Class OrderReceived_Collection
 
     Public Function Remove(ByVal item As cls_OrderReceived) As Boolean Implements System.Collections.Generic.ICollection(Of cls_OrderReceived).Remove
         Try
-            item.Dispose()
             Dim Success As Boolean = lc_Items.Remove(item)
             If Success Then
                 Try
-                    on_ItemChange(enm_Action.Delete, Nothing)
+                    on_ItemChange(enm_Action.Delete, item)
                 Catch ex As Exception
 
                 End Try
-
+                item.Dispose()
             End If
 
             Return Success
@@ -239,11 +238,11 @@ Public Class OrderReceived_Collection
 
         Dim liIndex As Integer = -1
 
-        For liCounter = 0 To lc_Items.Count - 1
+        For liCounter = lc_Items.Count - 1 To 0 Step -1
             If lc_Items(liCounter).IDNum_Stock_Card = u_IDNum_StockCard Then
 
                 If lc_Items(liCounter).AmountToSell = u_AmountToSell Then
-                    lc_Items.Remove(lc_Items(liCounter))
+                    lc_Items.RemoveAt(liCounter)
                 End If
 
             End If
@@ -322,7 +321,7 @@ Public Class OrderReceived_Collection
         lc_Result = lc_XMLElementParser.Set_Node_Value("CurrencyCode", "Eur")
         lc_Result = lc_XMLElementParser.Set_Node_Value("VAT_Rate_Lower", "10")
         lc_Result = lc_XMLElementParser.Set_Node_Value("VAT_Rate_Upper", "20")
-        lc_Result = lc_XMLElementParser.Set_Node_Value("Price_Total", prp_TotalPrice)
+        lc_Result = lc_XMLElementParser.Set_Node_Value("Price_Total", TotalPrice)
 
         lc_Result = lc_XMLElementParser.Set_ParentElement(u_ExportParameters.ParentElement)
 
@@ -374,7 +373,9 @@ Public Class OrderReceived_Collection
             Dim lc_XMLElementParser As New XMLElementParser(u_ExportParameters.ParentElement)
 
             lc_Result = lc_XMLElementParser.Set_ParentElement("/OBERON/Data/OrdersReceived/Record/Items")
+            If Not lc_Result.Result Then Return lc_Result
             lc_Result = lc_XMLElementParser.CreateElement("Item")
+            If Not lc_Result.Result Then Return lc_Result
             lc_Result = lc_XMLElementParser.Set_Node_Value("Number", lc_Items(liCounter).Number)
             lc_Result = lc_XMLElementParser.Set_Node_Value("Name", lc_Items(liCounter).Name)
             lc_Result = lc_XMLElementParser.Set_Node_Value("IDNum_Stock", lc_Items(liCounter).IDNum_Stock)
