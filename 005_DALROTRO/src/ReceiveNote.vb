@@ -505,12 +505,18 @@ Public Class ReceiveNote
 
         Dim objb_Item As Object
 
+        Dim l_IDNum As Long = CLng(u_IDNum)
+        If Err.Number <> 0 Then Return Nothing
+
         Dim iCnt_Items As Integer
         For iCnt_Items = 0 To Me.ReceiveNote_Items.Count - 1
-            If Me.ReceiveNote_Items.Item(iCnt_Items).IDNum = u_IDNum Then
+            If Me.ReceiveNote_Items.Item(iCnt_Items).IDNum = l_IDNum Then
+                objb_Item = Me.ReceiveNote_Items.Item(iCnt_Items)
                 bState = Me.ReceiveNote_Items.Remove(Me.ReceiveNote_Items.Item(iCnt_Items))
                 If bState = False Then
                     MsgBox("Chyba pri vymazaní položky '" & Me.ReceiveNote_Items.Item(iCnt_Items).Name & "'.", MsgBoxStyle.Information, "Zmazanie položky")
+                Else
+                    Me.on_ItemChange(enm_Action.Delete, CType(objb_Item, ReceiveNote_Item))
                 End If
                 Exit For
             End If
@@ -647,7 +653,7 @@ Public Class ReceiveNote
         uExError = uElementParser.Set_Node_Value("CurrencyCode", "Eur", False, False)
         uExError = uElementParser.Set_Node_Value("VAT_Rate_Lower", "10", False, False)
         uExError = uElementParser.Set_Node_Value("VAT_Rate_Upper", "20", False, False)
-        uExError = uElementParser.Set_Node_Value("Price_Total", Me.prp_TotalPrice, False, False)
+        uExError = uElementParser.Set_Node_Value("Price_Total", Me.TotalPrice, False, False)
 
         '--- Set parent element ----------------------------------------------------------------------------------------------------------------------------------------------
         uExError = uElementParser.Set_ParentElement(u_ExportParameters.ParentElement)
@@ -706,13 +712,14 @@ Public Class ReceiveNote
         Return uExErrorToReturn
     End Function
     Public Function ReceiveNote_Items_Export_ToXML(ByVal u_ExportParameters As cls_DataRecordExportParams, ByVal u_IDNumStock As Long) As mod_Exceptions.ZalvonoException
-        On Error Resume Next
         Dim uExErrorToReturn As mod_Exceptions.ZalvonoException = GetDefault()
         Dim uExError As mod_Exceptions.ZalvonoException
+        Try
 
         Dim iCnt_ReceiveNoteItems As Integer
         For iCnt_ReceiveNoteItems = 0 To Me.ReceiveNote_Items.Count - 1
             '--- Reset helper variables ------------------------------------------------------------------------------------------------------------------------------------------
+            If Me.ReceiveNote_Items.Item(iCnt_ReceiveNoteItems).IDNum_Stock <> u_IDNumStock Then Continue For
             uExError = GetDefault()
             Dim xElementOBERONTransmissionData As System.Xml.XmlElement = Nothing
 
@@ -754,6 +761,11 @@ Public Class ReceiveNote
 
         uExErrorToReturn.Result = True
         Return uExErrorToReturn
+        Catch ex As Exception
+            uExErrorToReturn.Description = ex.Message
+            uExErrorToReturn.Result = False
+            Return uExErrorToReturn
+        End Try
     End Function
 #End Region
 
