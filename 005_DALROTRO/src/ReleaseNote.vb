@@ -242,9 +242,12 @@ Public Class ReleaseNote
         Dim result As Boolean = False
         Dim idx As Integer = -1
 
+        Dim l_IDNum As Double = CDbl(u_IDNum)
+        If Err.Number <> 0 Then Return result
+
         'Vyhlada polozku podla ID
         For i As Integer = 0 To ReleaseNote_Items.Count - 1
-            If ReleaseNote_Items(i).IDNum = CDbl(u_IDNum) Then
+            If ReleaseNote_Items(i).IDNum = l_IDNum Then
                 result = ReleaseNote_Items.Remove(ReleaseNote_Items(i))
 
                 If result = False Then
@@ -255,6 +258,8 @@ Public Class ReleaseNote
             End If
 
         Next
+
+        Return result
 
     End Function
 
@@ -315,7 +320,7 @@ Public Class ReleaseNote
         parser = x.Set_Node_Value("CurrencyCode", "Eur", False, False)
         parser = x.Set_Node_Value("VAT_Rate_Lower", "10", False, False)
         parser = x.Set_Node_Value("VAT_Rate_Upper", "20", False, False)
-        parser = x.Set_Node_Value("Price_Total", prp_TotalPrice, False, False)
+        parser = x.Set_Node_Value("Price_Total", TotalPrice, False, False)
 
         parser = x.Set_ParentElement(u_ExportParameters.ParentElement)
         parser = x.CreateElement("Company", True, False)
@@ -371,6 +376,7 @@ Public Class ReleaseNote
 
 
         For i As Integer = 0 To ReleaseNote_Items.Count - 1
+            If ReleaseNote_Items(i).IDNum_Stock <> u_IDNumStock Then Continue For
             Dim parser As ZalvonoException = GetDefault()
             Dim node_Condition As Xml.XmlElement = Nothing
 
