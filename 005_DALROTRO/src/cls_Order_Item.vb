@@ -8,7 +8,7 @@ Public Class cls_Order_Item
 
 #Region " From_StockCard "
     Public Sub From_StockCard(ByVal u_StockCard As OBERONSaleEngine.StockCard)
-        On Error Resume Next
+        On Error GoTo 0
         With u_StockCard
             Me.IDNum = .IDNum
             Me.IDNum_Stock = .Stock_IDNum
@@ -66,7 +66,7 @@ Public Class cls_Order_Item
             Return prp_NameWithCashRegisterCode
         End Get
         Set(ByVal value As String)
-            Dim lc_Name As String = Me.Name
+            Dim lc_Name As String = If(Me.Name, String.Empty)
             Dim lc_CashRegisterCode As String = Me.CashRegisterCode
             If MAIN.pb_AppEngine.AppConfiguration.Communication.ShowCRCode Then
                 If lc_Name.Length > 14 Then
