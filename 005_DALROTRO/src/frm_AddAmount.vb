@@ -11,6 +11,11 @@ Public Class frm_AddAmount
 
         '## error handler
         On Error Resume Next
+        If Not IsNumeric(txt_AddAmount.Text) Then
+            MsgBox("Zadané množstvo nie je platné číslo.", MsgBoxStyle.Information, "ELMELIA PDA")
+            txt_AddAmount.Focus()
+            Exit Sub
+        End If
         If CDbl(txt_AddAmount.Text) = 0 Then
             MsgBox("Nie je možné zadať nulové množstvo.", MsgBoxStyle.Information, "ELMELIA PDA")
             Exit Sub
