@@ -12,7 +12,9 @@ Public Class frm_AmountDelivered
 
         On Error Resume Next
 
-        If txt_AddAmount.Text = 0 Then
+        If Not IsNumeric(txt_AddAmount.Text) Then
+            MsgBox("Zadané množstvo nie je platné číslo.", MsgBoxStyle.Information, "Vydané množstvo")
+        ElseIf txt_AddAmount.Text = 0 Then
             MsgBox("Nie je možné zadať nulové množstvo.", MsgBoxStyle.Information, "Vydané množstvo")
         Else
             Me.DialogResult = Windows.Forms.DialogResult.OK
