@@ -112,6 +112,12 @@ Public Class frm_BusinessPartner
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         On Error Resume Next
         '
+        ' Ulozim zadane hodnoty do kolekcie
+        DocumentItems.BusinessPartner.Name = txtbox_Name.Text
+        DocumentItems.BusinessPartner.Obec = txtbox_City.Text
+        DocumentItems.BusinessPartner.ICO = txtbox_ICO.Text
+        DocumentItems.BusinessPartner.Psc = txtbox_PSC.Text
+        '
         Dim l_Item As New frm_Items(DocumentItems)
         '
         ' obnovim obsah v textboxoch
