@@ -87,13 +87,25 @@ Public Class frm_BusinessPartner_ReleaseNote
         Dim frm As New frm_ReleaseNote_Items(cls_ReleaseNote)
 
         Cursor.Current = Cursors.Default
+        If txtbox_Name.Text <> String.Empty Then
+            cls_ReleaseNote.BusinessPartner.Name = txtbox_Name.Text.ToString
+        End If
+        If txtbox_City.Text <> String.Empty Then
+            cls_ReleaseNote.BusinessPartner.Obec = txtbox_City.Text.ToString
+        End If
+        If txtbox_ICO.Text <> String.Empty Then
+            cls_ReleaseNote.BusinessPartner.ICO = txtbox_ICO.Text.ToString
+        End If
+        If txtbox_PSC.Text <> String.Empty Then
+            cls_ReleaseNote.BusinessPartner.Psc = txtbox_PSC.Text.ToString
+        End If
+
+        frm.ShowDialog()
         txtbox_City.Text = "Bratislava"
         txtbox_ICO.Text = ""
         txtbox_Name.Text = "Zákazník"
         txtbox_PSC.Text = ""
         txtbox_Name.SelectAll()
-
-        frm.ShowDialog()
         frm.Dispose()
         frm = Nothing
     End Sub
