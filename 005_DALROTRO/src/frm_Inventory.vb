@@ -318,15 +318,18 @@ Public Class frm_Inventory
     End Sub
 
 #Region "Handel Form"
+    Private lc_DescriptionFontSmall As Font = New Font("Tahoma", 7.5, FontStyle.Regular)
+    Private lc_DescriptionFontNormal As Font = New Font("Tahoma", 9, FontStyle.Regular)
+
     Private Sub txt_StockCard_Description_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt_StockCard_Description.TextChanged
         On Error Resume Next
 
         Set_DefaultSaveStatus()
 
         If txt_StockCard_Description.TextLength > 120 Then
-            txt_StockCard_Description.Font = New Font("Tahoma", 7.5, FontStyle.Regular)
+            txt_StockCard_Description.Font = lc_DescriptionFontSmall
         Else
-            txt_StockCard_Description.Font = New Font("Tahoma", 9, FontStyle.Regular)
+            txt_StockCard_Description.Font = lc_DescriptionFontNormal
         End If
     End Sub
 
@@ -434,6 +437,8 @@ Public Class frm_Inventory
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf lc_OBERONSaleEngine_ev_StockCardFound
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf lc_OBERONSaleEngine_ev_StockCardNotFound
         RemoveHandler MAIN.pb_AppEngine.ev_WebServiceConnection, AddressOf eh_WebServiceConnection
+        lc_DescriptionFontSmall.Dispose()
+        lc_DescriptionFontNormal.Dispose()
     End Sub
 
     Private Sub TimerBarCode_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerBarCode.Tick
