@@ -72,13 +72,14 @@ Public Class frm_Main
     End Sub
 
     Private Sub ListView1_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView_Menu.ItemActivate
-        On Error Resume Next
+        On Error GoTo ErrMenu
         Dim ret As SolraVo.Basic.Exceptions.mod_Exceptions.ZalvonoException = Nothing
 
         If ListView_Menu.Items(7).Selected Then
           'Scan nastavenia
             Dim frm_Sett As New frm_Scan_Settings
             frm_Sett.ShowDialog()
+            frm_Sett.Dispose()
         ElseIf ListView_Menu.Items(6).Selected Then
             MsgBox("V tejto verzii programu nie je táto možnosť podporovaná.", 64, "Pokladnica")
             Exit Sub
@@ -91,6 +92,7 @@ Public Class frm_Main
 
             Dim frm_Price_Checker As New frm_PriceChecker
             frm_Price_Checker.ShowDialog()
+            frm_Price_Checker.Dispose()
         ElseIf ListView_Menu.Items(2).Selected Then 'Objednavka prijata
             ret = Log_In()
             If ret.Result = False Then
@@ -99,6 +101,7 @@ Public Class frm_Main
 
             frm_BusinessPartner = New frm_BusinessPartner
             frm_BusinessPartner.ShowDialog()
+            frm_BusinessPartner.Dispose()
         ElseIf ListView_Menu.Items(1).Selected Then 'Prijemka
             ret = Log_In()
             If ret.Result = False Then
@@ -107,6 +110,7 @@ Public Class frm_Main
 
             frm_BusinessPartner_ReceiveNote = New frm_BusinessPartner_ReceiveNote
             frm_BusinessPartner_ReceiveNote.ShowDialog()
+            frm_BusinessPartner_ReceiveNote.Dispose()
         ElseIf ListView_Menu.Items(0).Selected Then 'Inventar
             ret = Log_In()
             If ret.Result = False Then
@@ -115,6 +119,7 @@ Public Class frm_Main
 
             Dim frm_Invetory As New frm_Inventory
             frm_Invetory.ShowDialog()
+            frm_Invetory.Dispose()
         ElseIf ListView_Menu.Items(4).Selected Then 'VP
             ret = Log_In()
             If ret.Result = False Then
@@ -123,6 +128,7 @@ Public Class frm_Main
 
             frm_BusinessPartner_ReleaseNote = New frm_BusinessPartner_ReleaseNote
             frm_BusinessPartner_ReleaseNote.ShowDialog()
+            frm_BusinessPartner_ReleaseNote.Dispose()
         ElseIf ListView_Menu.Items(5).Selected Then
             ret = Log_In()
             If ret.Result = False Then
@@ -131,7 +137,11 @@ Public Class frm_Main
 
             Dim frm_Stock As New frm_Stockout
             frm_Stock.ShowDialog()
+            frm_Stock.Dispose()
         End If
+        Exit Sub
+ErrMenu:
+        MsgBox(Err.Description, vbOKOnly + vbCritical, "OBERON PDA")
     End Sub
 
     Private Sub btn_close_Click_2(ByVal sender As Object, ByVal e As System.EventArgs) Handles btn_close.Click
