@@ -341,7 +341,15 @@ Public Class frm_Order_Items
 
                 Dim lc_ItemName As String = grid_Order_Items.SelectedCell.Row("Name")
 
-                If lc_AmountMemory.Items_AmountHistory.Item(grid_Order_Items.SelectedCell.RowIndex).IncomingAmount.Count = 0 Then
+                Dim lc_HistoryCount As Integer = 0
+                Dim lc_HistoryIndex As Integer
+                For lc_HistoryIndex = 0 To lc_AmountMemory.Items_AmountHistory.Count - 1
+                    If lc_AmountMemory.Items_AmountHistory.Item(lc_HistoryIndex).Item_ID = lc_ItemID Then
+                        lc_HistoryCount = lc_AmountMemory.Items_AmountHistory.Item(lc_HistoryIndex).IncomingAmount.Count
+                    End If
+                Next
+
+                If lc_HistoryCount = 0 Then
                     MsgBox("Položka neobsahuje históriu dodaných množstiev.", MsgBoxStyle.Critical, "OBERON PDA")
                     Exit Sub
                 End If
@@ -375,11 +383,10 @@ Public Class frm_Order_Items
                         End If
                     Next
 
-                    lc_frm_AmountHistory.Dispose()
-                    lc_frm_AmountHistory = Nothing
-
                     grid_Order_Items.Refresh()
                 End If
+                lc_frm_AmountHistory.Dispose()
+                lc_frm_AmountHistory = Nothing
             End If
         End If
     End Sub
@@ -558,7 +565,7 @@ Public Class frm_Order_Items
             Dim lc_Result As OBERON_WebService.ResultValueOfRecordBaseInfoWzKyX03Q
             lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex))
             MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = lc_OldTimeout
-            If lc_Result.result = False Then
+            If lc_Result Is Nothing OrElse lc_Result.result = False Then
 
                 If lc_Result Is Nothing Then
                     MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Url = MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_URL
@@ -571,6 +578,7 @@ Public Class frm_Order_Items
                         Dim lc_Result_XMLText As MsgBoxResult = Nothing
                         lc_Result_XMLText = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                         If lc_Result_XMLText = MsgBoxResult.Yes Then
+                            lc_XMLDoc.LoadXml(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex).XMLData)
                             lc_XMLDoc.Save(GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml")
                             MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                         End If
@@ -583,6 +591,7 @@ Public Class frm_Order_Items
                 Dim lc_Result_XMLText2 As MsgBoxResult = Nothing
                 lc_Result_XMLText2 = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                 If lc_Result_XMLText2 = MsgBoxResult.Yes Then
+                    lc_XMLDoc.LoadXml(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex).XMLData)
                     lc_XMLDoc.Save(GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml")
                     MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                 End If
