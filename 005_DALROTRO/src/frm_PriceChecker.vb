@@ -243,6 +243,7 @@ Public Class frm_PriceChecker
         On Error Resume Next
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf Me.lc_OBERONSaleEngine_ev_StockCardFound
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf Me.lc_OBERONSaleEngine_ev_StockCardNotFound
+        RemoveHandler MAIN.pb_AppEngine.ev_WebServiceConnection, AddressOf Me.eh_WebServiceConnection
     End Sub
 
     Private Sub TimerBarCode_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerBarCode.Tick
@@ -260,7 +261,7 @@ Public Class frm_PriceChecker
                     Return
                 End If
                 u_IntervalFromCurrentItem = Int(Environment.TickCount) - Me.lc_ScanBarCodeList(index).Milisecond
-                If index - 1 > 0 Then
+                If index - 1 >= 0 Then
                     Dim u_IntervalFromBefoItem As Int32
                     u_IntervalFromBefoItem = Int(Environment.TickCount) - Me.lc_ScanBarCodeList(index - 1).Milisecond
                     Dim u_CalcInterval As Int32 = Math.Abs(u_IntervalFromCurrentItem - u_IntervalFromBefoItem)
