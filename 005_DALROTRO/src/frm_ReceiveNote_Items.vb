@@ -174,7 +174,7 @@ Public Class frm_ReceiveNote_Items
 
                 h_Diff = Microsoft.VisualBasic.Int(Environment.TickCount) - lc_ScanBarCodeList(h).Milisecond
 
-                If (h - 1) > 0 Then
+                If (h - 1) >= 0 Then
                     h_Diff1 = Microsoft.VisualBasic.Int(Environment.TickCount) - lc_ScanBarCodeList(h - 1).Milisecond
                     If Math.Abs(h_Diff - h_Diff1) < 20 Then
                         txt_StockCard_Number.SelectAll()
@@ -311,6 +311,7 @@ Public Class frm_ReceiveNote_Items
         If h_Result = Windows.Forms.DialogResult.OK Then
         Else
             TimerBarcode.Enabled = True
+            h_Form.Dispose()
             Exit Sub
         End If
         h_Form.Dispose()
@@ -431,6 +432,7 @@ Public Class frm_ReceiveNote_Items
 
                     End If
 
+                    Cursor.Current = Cursors.Default
                     Exit Sub
                 End If
 
@@ -479,6 +481,7 @@ Public Class frm_ReceiveNote_Items
 
                     If Not i_Error.Result Then
                         MsgBox("Chyba pri zápise zmien na položku s názvom '" & h_StockCardName & "'.", MsgBoxStyle.Critical, "OBERON PDA")
+                        h_Form.Dispose()
                         Exit Sub
                     End If
 
@@ -658,7 +661,7 @@ Public Class frm_ReceiveNote_Items
                             MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = 15000
                             g_ResultDelivery = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReceiveNoteFromXML(i_ReceiveCreateList(h))
                             MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = h_WebServideTimeout
-                            If g_ResultDelivery.result = False Then
+                            If g_ResultDelivery Is Nothing OrElse g_ResultDelivery.result = False Then
 
                                 If g_ResultDelivery Is Nothing Then
                                     MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Url = MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_URL
@@ -670,6 +673,7 @@ Public Class frm_ReceiveNote_Items
 
                                         h_DialogResult2 = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                                         If h_DialogResult2 = MsgBoxResult.Yes Then
+                                            h_XMLDocument.LoadXml(i_ReceiveCreateList(h).XMLData)
                                             h_XMLDocument.Save(GetPath() & "\" & lc_ReceiveNote.Document_Number & ".xml")
                                             MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath() & "\" & lc_ReceiveNote.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                                         End If
@@ -682,6 +686,7 @@ Public Class frm_ReceiveNote_Items
 
                                     h_DialogResult2 = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                                     If h_DialogResult2 = MsgBoxResult.Yes Then
+                                        h_XMLDocument.LoadXml(i_ReceiveCreateList(h).XMLData)
                                         h_XMLDocument.Save(GetPath() & "\" & lc_ReceiveNote.Document_Number & ".xml")
                                         MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath() & "\" & lc_ReceiveNote.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                                     End If
@@ -699,6 +704,7 @@ Public Class frm_ReceiveNote_Items
             End If
         End If
 lbl_End:
+        If Not h_DialogForm Is Nothing Then h_DialogForm.Dispose()
         Cursor.Current = Cursors.Default
         MenuItem2.Enabled = True
     End Sub
