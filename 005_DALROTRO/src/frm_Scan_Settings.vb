@@ -128,13 +128,13 @@ Public Class frm_Scan_Settings
             End If
 
             'Webservice_XMLCommunication
-            If .Webservice_XMLCommunication IsNot String.Empty Then
+            If Not String.IsNullOrEmpty(.Webservice_XMLCommunication) Then
                 Me.cmb_XMLCommunication.Items.Add(.Webservice_XMLCommunication)
                 Me.cmb_XMLCommunication.SelectedItem = .Webservice_XMLCommunication
             End If
 
             'CompanyBranch
-            If .CompanyBranch IsNot String.Empty Then
+            If Not String.IsNullOrEmpty(.CompanyBranch) Then
                 Me.cmb_branches.Items.Add(.CompanyBranch)
                 Me.cmb_branches.SelectedItem = .CompanyBranch
             End If
@@ -303,7 +303,7 @@ Public Class frm_Scan_Settings
 
         Dim lc_StockCardInventoryService_Result As OBERON_WebService.ResultValueOfstring = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.LoginUser(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName, MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginPassword)
 
-        If lc_StockCardInventoryService_Result Is Nothing Or lc_StockCardInventoryService_Result.result = False Then
+        If lc_StockCardInventoryService_Result Is Nothing OrElse lc_StockCardInventoryService_Result.result = False Then
             Me.Label4.Focus()
             MsgBox("Chyba pri pripojení k webovej službe. ", MsgBoxStyle.Information, "Zoznam skladov")
 
@@ -415,8 +415,8 @@ Public Class frm_Scan_Settings
 
             Dim lc_StockCardInventoryService_Result As OBERON_WebService.ResultValueOfstring = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.LoginUser(Me.txt_UserName.Text.ToString, Me.txt_UserPassword.Text.ToString)
 
-            If lc_StockCardInventoryService_Result.result = False Then
-                If lc_StockCardInventoryService_Result.description = String.Empty Then
+            If lc_StockCardInventoryService_Result Is Nothing OrElse lc_StockCardInventoryService_Result.result = False Then
+                If lc_StockCardInventoryService_Result Is Nothing OrElse lc_StockCardInventoryService_Result.description = String.Empty Then
                     MsgBox("Nepodarilo sa pripojiť k webovej službe.", MsgBoxStyle.Critical, "OBERON PDA")
                 Else
                     MsgBox(lc_StockCardInventoryService_Result.description, MsgBoxStyle.Critical, "OBERON PDA")
@@ -476,7 +476,7 @@ Public Class frm_Scan_Settings
         On Error Resume Next
         Dim lc_dialogResult As Windows.Forms.DialogResult = Windows.Forms.DialogResult.None
 
-        Dim lc_Form As New frm_SetKeyBindings("Enter")
+        Using lc_Form As New frm_SetKeyBindings("Enter")
         lc_dialogResult = lc_Form.ShowDialog()
 
         If lc_dialogResult = Windows.Forms.DialogResult.OK Then
@@ -484,13 +484,14 @@ Public Class frm_Scan_Settings
         ElseIf lc_dialogResult = Windows.Forms.DialogResult.Retry Then
             Exit Sub
         End If
+        End Using
     End Sub
 
     Private Sub btn_SetESC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SetESC.Click
         On Error Resume Next
         Dim lc_dialogResult As Windows.Forms.DialogResult = Windows.Forms.DialogResult.None
 
-        Dim lc_Form As New frm_SetKeyBindings("ESC")
+        Using lc_Form As New frm_SetKeyBindings("ESC")
         lc_dialogResult = lc_Form.ShowDialog()
 
         If lc_dialogResult = Windows.Forms.DialogResult.OK Then
@@ -498,6 +499,7 @@ Public Class frm_Scan_Settings
         ElseIf lc_dialogResult = Windows.Forms.DialogResult.Retry Then
             Exit Sub
         End If
+        End Using
 
     End Sub
 
@@ -505,7 +507,7 @@ Public Class frm_Scan_Settings
         On Error Resume Next
         Dim lc_dialogResult As Windows.Forms.DialogResult = Windows.Forms.DialogResult.None
 
-        Dim lc_Form As New frm_SetKeyBindings("Zodvihnúť hovor")
+        Using lc_Form As New frm_SetKeyBindings("Zodvihnúť hovor")
         lc_dialogResult = lc_Form.ShowDialog()
 
         If lc_dialogResult = Windows.Forms.DialogResult.OK Then
@@ -513,6 +515,7 @@ Public Class frm_Scan_Settings
         ElseIf lc_dialogResult = Windows.Forms.DialogResult.Retry Then
             Exit Sub
         End If
+        End Using
     End Sub
 
     Private Sub Button5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
