@@ -37,10 +37,11 @@ Public Class frm_Set_StockCard_Values
                 txt_AddAmount.Text = lc_StockCard_Income_Data.Amount_Income
             End If
         Else
-            txt_Price.Text = "0"
             If urf_StockCard_Income_Data.Use_Alternate_Unit Then
+                lc_StockCard_Income_Data.Amount_Income = Math.Round(lc_StockCard_Income_Data.Amount / lc_StockCard_Income_Data.Unit_Income_Coeficient, 3)
                 cmb_Units.Items.Add(urf_StockCard_Income_Data.Unit_Income.ToString) : cmb_Units.SelectedIndex = 1
             End If
+            txt_Price.Text = "0"
         End If
 
     End Sub
@@ -70,6 +71,8 @@ Public Class frm_Set_StockCard_Values
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         On Error Resume Next
+        If Not IsNumeric(txt_AddAmount.Text) Then txt_AddAmount.Focus() : Exit Sub
+        If Not IsNumeric(txt_Price.Text) Then txt_Price.Focus() : Exit Sub
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
