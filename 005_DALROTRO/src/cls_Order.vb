@@ -115,8 +115,8 @@ Public Class cls_Order
         Implements ICollection(Of cls_Order_Item).Remove
 
         Try
-            item.Dispose()
             Dim result1 As Boolean = lc_Order_Items.Remove(item)
+            If result1 Then item.Dispose()
             Return result1
 
         Catch ex As Exception
@@ -130,8 +130,11 @@ Public Class cls_Order
         Dim lc_Result As Boolean = False
         Dim lc_Counter As Integer = -1
 
+        Dim lc_IDNum As Long = CLng(u_IDNum)
+        If Err.Number <> 0 Then Return lc_Result
+
         For lc_Counter = 0 To lc_Order_Items.Count - 1
-            If lc_Order_Items.Item(lc_Counter).IDNum = u_IDNum Then
+            If lc_Order_Items.Item(lc_Counter).IDNum = lc_IDNum Then
 
                 lc_Result = lc_Order_Items.Remove(lc_Order_Items.Item(lc_Counter))
                 If lc_Result = False Then MsgBox("Chyba pri vymazaní položky '" & lc_Order_Items.Item(lc_Counter).Name & "'.", MsgBoxStyle.Information, "Zmazanie položky")
@@ -279,9 +282,9 @@ Public Class cls_Order
             lc_xmlParser = New XMLElementParser(u_ExportParameters.ParentElement)
 
             lc_Result_Item = lc_xmlParser.Set_ParentElement("/OBERON/Data/ReleaseNotes/Record/Items")
-            lc_Result_Item = lc_xmlParser.CreateElement("Item", True, False)
 
             If lc_Order_Items.Item(lc_Counter).IDNum_Stock = u_IDNumStock And Not lc_Order_Items.Item(lc_Counter).Amount_Delivered = 0 Then
+                lc_Result_Item = lc_xmlParser.CreateElement("Item", True, False)
 
                 lc_Result_Item = lc_xmlParser.Set_Node_Value("Number", lc_Order_Items.Item(lc_Counter).Number, False, False)
                 lc_Result_Item = lc_xmlParser.Set_Node_Value("Name", lc_Order_Items.Item(lc_Counter).Name, False, False)
