@@ -458,7 +458,7 @@ Public Class frm_Inventory
                 If u_IntervalNow > 500 Then Exit Sub
                 u_IntervalNow = Environment.TickCount - lc_ScanBarCodeList.Item(u_Count).Milisecond
 
-                If (u_Count - 1) > 0 Then
+                If (u_Count - 1) >= 0 Then
                     u_IntervalBefore = Environment.TickCount - lc_ScanBarCodeList.Item(u_Count - 1).Milisecond
 
                     If Math.Abs(u_IntervalNow - u_IntervalBefore) < 20 Then

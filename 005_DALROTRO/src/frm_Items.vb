@@ -419,7 +419,7 @@ Public Class frm_Items
 
                 'Ak rýchlosť posledného znaku bola menšia, vyskoč
                 curr_Time = Int(Environment.TickCount) - Me.lc_ScanBarCodeList(i).Milisecond
-                If i - 1 > 0 Then
+                If i - 1 >= 0 Then
                     Dim pred_Time As Integer = Int(Environment.TickCount) - Me.lc_ScanBarCodeList(i - 1).Milisecond
                     If Math.Abs(curr_Time - pred_Time) < 20 Then
                         Me.txt_StockCard_Number.SelectAll()

@@ -130,7 +130,7 @@ Public Class frm_Order_Items
 
                 lc_Duration = Int(Environment.TickCount) - lc_ScanBarCodeList(lc_Count).Milisecond
 
-                If (lc_Count - 1) > 0 Then
+                If (lc_Count - 1) >= 0 Then
                     Dim lc_Duration_previus As Integer
                     lc_Duration_previus = Int(Environment.TickCount) - lc_ScanBarCodeList(lc_Count - 1).Milisecond
 

@@ -162,7 +162,7 @@ Public Class frm_ReleaseNote_Items
                 Dim MSBegin = Int(Environment.TickCount) - lc_ScanBarCodeList(i).Milisecond
                 If (MSBegin) > 500 Then Exit Sub
                 Dim MSBegin0 = Int(Environment.TickCount) - lc_ScanBarCodeList(i).Milisecond
-                If (i - 1 > 0) Then
+                If (i - 1 >= 0) Then
                     Dim MSBegin1 = Int(Environment.TickCount) - lc_ScanBarCodeList(i - 1).Milisecond
                     If (Math.Abs(MSBegin0 - MSBegin1)) < 20 Then
                         txt_StockCard_Number.SelectAll()
