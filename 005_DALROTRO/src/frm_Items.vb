@@ -348,12 +348,12 @@ Public Class frm_Items
                     Next
                     Me.OrderReceived_Collection.Change_AmountToSell(id, stockCardNewAmount)
 
-                    frm_AmountHistory.Dispose()
-                    frm_AmountHistory = Nothing
                     Me.SmartGrid1.Refresh()
 
                     Me.lbl_Total_Price.Text = Me.OrderReceived_Collection.TotalPrice.ToString & " €"
                 End If
+                frm_AmountHistory.Dispose()
+                frm_AmountHistory = Nothing
             End If
         End If
     End Sub

@@ -439,13 +439,12 @@ Public Class frm_ReleaseNote_Items
 
                 Me.lc_ReleaseNote.Change_AmountToSell(lc_IDNum, lc_SellAmountTotal)
 
-                lc_AmountHistory_Dialog.Dispose()
-                lc_AmountHistory_Dialog = Nothing
-
                 Me.grid_ReleaseNote_Items.Refresh()
                 Me.lbl_Total_Price.Text = CStr(Me.lc_ReleaseNote.TotalPrice.ToString()) & " €"
 
             End If
+            lc_AmountHistory_Dialog.Dispose()
+            lc_AmountHistory_Dialog = Nothing
         End If
     End Sub
 
@@ -649,7 +648,7 @@ Public Class frm_ReleaseNote_Items
                 lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_Args(i))
                 MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = lc_WebService_Timeout
 
-                If Not (lc_Result.result) Then
+                If lc_Result Is Nothing OrElse Not (lc_Result.result) Then
                     If lc_Result Is Nothing Then
                         MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Url = MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_URL
                         V = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.GetVersion
@@ -660,6 +659,7 @@ Public Class frm_ReleaseNote_Items
                             lc_SaveResult = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do ELMELIA-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
 
                             If lc_SaveResult = MsgBoxResult.Yes Then
+                                XmlDoc.LoadXml(lc_Args(i).XMLData)
                                 XmlDoc.Save(GetPath & "\" & Me.lc_ReleaseNote.Document_Number & ".xml")
                                 MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & Me.lc_ReleaseNote.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                             End If
@@ -671,6 +671,7 @@ Public Class frm_ReleaseNote_Items
                         lc_SaveResult = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do ELMELIA-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
 
                         If lc_SaveResult = MsgBoxResult.Yes Then
+                            XmlDoc.LoadXml(lc_Args(i).XMLData)
                             XmlDoc.Save(GetPath & "\" & Me.lc_ReleaseNote.Document_Number & ".xml")
                             MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & Me.lc_ReleaseNote.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                         End If
