@@ -23,6 +23,11 @@ Public Class frm_Set_StockCard_Amount
 
     Private Sub btn_OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_OK.Click
         On Error Resume Next
+        If Not IsNumeric(txt_AddAmount.Text) Then
+            MsgBox("Zadané množstvo nie je platné číslo.", MsgBoxStyle.Information, "OBERON PDA")
+            txt_AddAmount.Focus()
+            Exit Sub
+        End If
         If CDbl(txt_AddAmount.Text) = 0 Then
             MsgBox("Nie je možné zadať nulové množstvo.", MsgBoxStyle.Information, "OBERON PDA")
             Exit Sub
