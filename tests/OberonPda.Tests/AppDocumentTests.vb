@@ -314,10 +314,37 @@ Public Class AppDocumentTests
             Dim lc_Sent As New List(Of Xml.XmlDocument)
             Assert.Equal({"VY-0001", "VY-0002"}, SendReleaseNote(lc_Service, lc_Note, lc_Sent))
             Assert.Equal({"Hlavný sklad", "Sklad Nitra"}, lc_Sent.Select(Function(x) x.SelectSingleNode("//Record/Stock").InnerText))
+            Assert.Equal({"10001", "10005"}, lc_Sent.Select(AddressOf ItemNumbers))
             Assert.Equal({lc_Before(0), lc_Before(1) - 1D}, {Evidence(Milk), Evidence(Coffee)})        ' milk in Sklad Nitra, coffee
             MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_Stock = "Hlavný sklad"
             Assert.Equal(47D, Evidence(Milk))
         End Using
     End Sub
+
+    ' The same for a receive note: each stock's XML holds that stock's lines only.
+    <Fact>
+    Public Sub ReceiveNote_CardsOfTwoStocks_EachStocksNoteHoldsItsOwnLines()
+        Using lc_Server As New OberonServerFixture
+            Dim lc_Service As WS.OBERONService = StartApp(lc_Server)
+            Dim lc_Note As New ReceiveNote With {.BusinessPartner = FindPartner("Jednota"), .External_Document_Number = "DL-2024-18"}
+            Dim lc_Lines As New List(Of OBERONSaleEngine.StockCard) From {Find(Milk)}
+            MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_Stock = "Sklad Nitra"
+            lc_Lines.Add(Find(Coffee))
+            For Each lc_Card As OBERONSaleEngine.StockCard In lc_Lines
+                Dim lc_Line As New ReceiveNote_Item
+                lc_Line.From_StockCard(lc_Card, OfferedValues(lc_Note, lc_Card))
+                lc_Note.Add(lc_Line, True)
+            Next
+
+            Dim lc_Sent As New List(Of Xml.XmlDocument)
+            Assert.Equal({"PR-0001", "PR-0002"}, SendReceiveNote(lc_Service, lc_Note, lc_Sent))
+            Assert.Equal({"10001", "10005"}, lc_Sent.Select(AddressOf ItemNumbers))
+            MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_Stock = "Hlavný sklad"
+        End Using
+    End Sub
+
+    Private Shared Function ItemNumbers(ByVal u_Xml As Xml.XmlDocument) As String
+        Return String.Join(" ", u_Xml.SelectNodes("//Record/Items/Item/Number").Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText))
+    End Function
 
 End Class

@@ -131,6 +131,7 @@ Public Class LibraryBasicTests
         Assert.Equal(New TimeSpan(14, 7, 0), Convert_String_To_Time("14:07").TimeOfDay)
         Assert.Equal(d, Convert_String_To_DateTime("05.03.2024 14:07:09"))
         Assert.Equal(Date.MinValue, Convert_String_To_Date("5.3"))
+        Assert.Equal(Date.MinValue, Convert_String_To_Date("31.02.2024"))  ' no 31st in February: not the 2nd of March
         Assert.Equal(Date.MinValue, Convert_String_To_DateTime("5.3.2024 nikdy"))
 
         Assert.Equal("02.01 - 04.03.24", Convert_DateInterval_ToUserText(New Date(2024, 1, 2), New Date(2024, 3, 4)))
