@@ -995,7 +995,7 @@ vyst:
                 End Select
             End If
         Else
-            u_Weight = CType(0, Integer)
+            u_Weight = 0
         End If
 
         m_Result.Result = True

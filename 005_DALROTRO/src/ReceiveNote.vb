@@ -206,7 +206,7 @@ Public Class ReceiveNote
                 prp_TotalPrice = Decimal.Add(prp_TotalPrice, Me.ReceiveNote_Items.Item(iCnt_Document_Item).PriceWithVAT)
             Next
 
-            prp_TotalPrice = Round(Convert.ToDouble(prp_TotalPrice), 2, CType(1, enm_RoundType))
+            prp_TotalPrice = Round(Convert.ToDouble(prp_TotalPrice), 2, enm_RoundType.Math)
             Return prp_TotalPrice
         End Get
     End Property
@@ -325,7 +325,7 @@ Public Class ReceiveNote
             If iIndex >= 0 Then
                 If u_AddToExisting Then
                     Me.ReceiveNote_Items.Item(iIndex).AmountToSell = Decimal.Add(Me.ReceiveNote_Items.Item(iIndex).AmountToSell, item.AmountToSell)
-                    Me.ReceiveNote_Items.Item(iIndex).AmountToSell = Round(Convert.ToDouble(Me.ReceiveNote_Items.Item(iIndex).AmountToSell), 2, CType(1, enm_RoundType))
+                    Me.ReceiveNote_Items.Item(iIndex).AmountToSell = Round(Convert.ToDouble(Me.ReceiveNote_Items.Item(iIndex).AmountToSell), 2, enm_RoundType.Math)
                     Me.ReceiveNote_Items.Item(iIndex).AmountToSell_Other = Decimal.Add(Me.ReceiveNote_Items.Item(iIndex).AmountToSell_Other, item.AmountToSell_Other)
                     Me.ReceiveNote_Items.Item(iIndex).PriceWithVATUnit = item.PriceWithVATUnit
                     Me.on_ItemChange(enm_Action.Edit, Me.ReceiveNote_Items.Item(iIndex))

@@ -81,7 +81,7 @@ Public Class frm_Main
             frm_Sett.ShowDialog()
             frm_Sett.Dispose()
         ElseIf ListView_Menu.Items(6).Selected Then
-            MsgBox("V tejto verzii programu nie je táto možnosť podporovaná.", 64, "Pokladnica")
+            MsgBox("V tejto verzii programu nie je táto možnosť podporovaná.", MsgBoxStyle.Information, "Pokladnica")
             Exit Sub
 
         ElseIf ListView_Menu.Items(3).Selected Then
