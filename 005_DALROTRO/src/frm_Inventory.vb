@@ -339,7 +339,7 @@ Public Class frm_Inventory
         Dim u_Value As OBERON_WebService.ResultValueOfstring = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Logout(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName)
     End Sub
 
-    Private Sub frm_Scan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_Inventory_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
         On Error Resume Next
         If e.KeyCode = APP_KEYCODE_ENTER Then
@@ -417,7 +417,7 @@ Public Class frm_Inventory
 
     Private ISLoaded As Boolean = False
 
-    Private Sub frm_Scan_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frm_Inventory_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         On Error Resume Next
 
         lc_Barcode_Scanner = New BarCode(BarCode.enm_DeviceTypes.AUTO)
@@ -432,7 +432,7 @@ Public Class frm_Inventory
 
     End Sub
 
-    Private Sub frm_Scan_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frm_Inventory_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         On Error Resume Next
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf lc_OBERONSaleEngine_ev_StockCardFound
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf lc_OBERONSaleEngine_ev_StockCardNotFound

@@ -388,7 +388,7 @@ Public Class frm_Items
 
     End Sub
 
-    Private Sub frm_Scan_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
+    Private Sub frm_Items_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         On Error Resume Next
 
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf eh_OBERONSaleEngine_ev_StockCardFound

@@ -201,7 +201,7 @@ Public Class frm_PriceChecker
         Dim lc As ResultValueOfstring = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Logout(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName)
     End Sub
 
-    Private Sub frm_Scan_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frm_PriceChecker_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         On Error Resume Next
         If e.KeyCode = Windows.Forms.Keys.Up Then
             If Me.btn_MarkStockCard.Focused Then
@@ -215,7 +215,7 @@ Public Class frm_PriceChecker
         End If
     End Sub
 
-    Private Sub frm_Scan_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frm_PriceChecker_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         On Error Resume Next
 
         MAIN.Set_ApplicationFormParameters(Me, , False)
@@ -239,7 +239,7 @@ Public Class frm_PriceChecker
 
     End Sub
 
-    Private Sub frm_Scan_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    Private Sub frm_PriceChecker_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         On Error Resume Next
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardFound, AddressOf Me.lc_OBERONSaleEngine_ev_StockCardFound
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_StockCardNotFound, AddressOf Me.lc_OBERONSaleEngine_ev_StockCardNotFound
