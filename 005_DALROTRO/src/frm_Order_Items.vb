@@ -444,8 +444,8 @@ Public Class frm_Order_Items
         Dim lc_ConnectionOK As Boolean
         Dim lc_VersionInfo As OBERON_WebService.VersionInfo
 
-        Dim lc_SetStock_Arg_Inventory As OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
-        Dim lc_SetStock_Arg_Inventory_list As List(Of OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
+        Dim lc_SetStock_Arg_ReleaseNote As OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
+        Dim lc_SetStock_Arg_ReleaseNote_list As List(Of OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
         Dim lc_ItemIDList As List(Of Long)
 
         Dim lc_XMLDoc As XmlDocument = Nothing
@@ -487,7 +487,7 @@ Public Class frm_Order_Items
             GoTo lb_ExitSub
         End If
 
-        lc_SetStock_Arg_Inventory_list = New List(Of OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
+        lc_SetStock_Arg_ReleaseNote_list = New List(Of OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg)
         lc_ItemIDList = New List(Of Long)
 
         lc_SelectedOrder.GetIDNumOfStocks(lc_ItemIDList)
@@ -548,22 +548,22 @@ Public Class frm_Order_Items
                 GoTo lb_ExitSub
             End If
 
-            lc_SetStock_Arg_Inventory = New OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
-            lc_SetStock_Arg_Inventory.XMLData = lc_XMLDoc.InnerXml
-            lc_SetStock_Arg_Inventory.ImportAsOriginal = True
-            lc_SetStock_Arg_Inventory.ImportAsOriginalSpecified = False
+            lc_SetStock_Arg_ReleaseNote = New OBERON_WebService.SetStock_ReleaseNoteFromXML_Arg
+            lc_SetStock_Arg_ReleaseNote.XMLData = lc_XMLDoc.InnerXml
+            lc_SetStock_Arg_ReleaseNote.ImportAsOriginal = True
+            lc_SetStock_Arg_ReleaseNote.ImportAsOriginalSpecified = False
 
-            lc_SetStock_Arg_Inventory.XMLCommunicationSettings = Nothing
+            lc_SetStock_Arg_ReleaseNote.XMLCommunicationSettings = Nothing
 
-            lc_SetStock_Arg_Inventory_list.Add(lc_SetStock_Arg_Inventory)
+            lc_SetStock_Arg_ReleaseNote_list.Add(lc_SetStock_Arg_ReleaseNote)
         Next
 
         Dim lc_ReleaseNoteIndex As Integer
-        For lc_ReleaseNoteIndex = 0 To lc_SetStock_Arg_Inventory_list.Count - 1
+        For lc_ReleaseNoteIndex = 0 To lc_SetStock_Arg_ReleaseNote_list.Count - 1
             Dim lc_OldTimeout As Integer = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout
             MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = 25000
             Dim lc_Result As OBERON_WebService.ResultValueOfRecordBaseInfoWzKyX03Q
-            lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex))
+            lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.SetStock_ReleaseNoteFromXML(lc_SetStock_Arg_ReleaseNote_list(lc_ReleaseNoteIndex))
             MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.Timeout = lc_OldTimeout
             If lc_Result Is Nothing OrElse lc_Result.result = False Then
 
@@ -578,7 +578,7 @@ Public Class frm_Order_Items
                         Dim lc_Result_XMLText As MsgBoxResult = Nothing
                         lc_Result_XMLText = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                         If lc_Result_XMLText = MsgBoxResult.Yes Then
-                            lc_XMLDoc.LoadXml(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex).XMLData)
+                            lc_XMLDoc.LoadXml(lc_SetStock_Arg_ReleaseNote_list(lc_ReleaseNoteIndex).XMLData)
                             lc_XMLDoc.Save(GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml")
                             MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                         End If
@@ -591,7 +591,7 @@ Public Class frm_Order_Items
                 Dim lc_Result_XMLText2 As MsgBoxResult = Nothing
                 lc_Result_XMLText2 = MsgBox("Export výdajky neprebehol úspešne, prajete si uložiť kópiu vytvoreného XML na lokálne úložište PDA? Túto kópiu XML je možné importovať do OBERON-u samostatne.", MsgBoxStyle.YesNo, "Uloženie XML")
                 If lc_Result_XMLText2 = MsgBoxResult.Yes Then
-                    lc_XMLDoc.LoadXml(lc_SetStock_Arg_Inventory_list(lc_ReleaseNoteIndex).XMLData)
+                    lc_XMLDoc.LoadXml(lc_SetStock_Arg_ReleaseNote_list(lc_ReleaseNoteIndex).XMLData)
                     lc_XMLDoc.Save(GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml")
                     MsgBox("XML súbor bol uložený. Cesta k súboru: " & GetPath & "\" & lc_SelectedOrder.Document_Number & ".xml", MsgBoxStyle.Information, "Uloženie XML")
                 End If
