@@ -8,6 +8,11 @@ Public Class frm_BusinessPartner_ReceiveNote
     On Error Resume Next
     RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerFound
     RemoveHandler pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerNotFound, AddressOf eh_ELMELIASaleEngine_ev_BusinessPartnerNotFound
+    Set_BusinessPartner_FromTextBoxes()
+  End Sub
+
+  Private Sub Set_BusinessPartner_FromTextBoxes()
+    On Error Resume Next
     If txtbox_Name.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Name = txtbox_Name.Text.ToString()
     If txtbox_City.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Obec = txtbox_City.Text.ToString()
     If txtbox_ICO.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.ICO = txtbox_ICO.Text.ToString()
@@ -78,10 +83,7 @@ Public Class frm_BusinessPartner_ReceiveNote
 
   Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
     On Error Resume Next
-    If txtbox_Name.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Name = txtbox_Name.Text.ToString()
-    If txtbox_City.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Obec = txtbox_City.Text.ToString()
-    If txtbox_ICO.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.ICO = txtbox_ICO.Text.ToString()
-    If txtbox_PSC.Text <> String.Empty Then cls_ReceiveNote.BusinessPartner.Psc = txtbox_PSC.Text.ToString()
+    Set_BusinessPartner_FromTextBoxes()
     Dim first As New frm_ReceiveNote_Items(cls_ReceiveNote)
     System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
     Me.txtbox_City.Text = "Bratislava"

@@ -11,6 +11,12 @@ Public Class frm_BusinessPartner_ReleaseNote
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerFound, AddressOf Me.eh_OBERONSaleEngine_ev_BusinessPartnerFound
         RemoveHandler MAIN.pb_AppEngine.OBERONSaleEngine.ev_BusinessPartnerNotFound, AddressOf Me.eh_OBERONSaleEngine_ev_BusinessPartnerNotFound
 
+        Set_BusinessPartner_FromTextBoxes()
+
+    End Sub
+
+    Private Sub Set_BusinessPartner_FromTextBoxes()
+        On Error Resume Next
         If txtbox_Name.Text <> String.Empty Then
             cls_ReleaseNote.BusinessPartner.Name = txtbox_Name.Text.ToString
         End If
@@ -87,18 +93,7 @@ Public Class frm_BusinessPartner_ReleaseNote
         Dim frm As New frm_ReleaseNote_Items(cls_ReleaseNote)
 
         Cursor.Current = Cursors.Default
-        If txtbox_Name.Text <> String.Empty Then
-            cls_ReleaseNote.BusinessPartner.Name = txtbox_Name.Text.ToString
-        End If
-        If txtbox_City.Text <> String.Empty Then
-            cls_ReleaseNote.BusinessPartner.Obec = txtbox_City.Text.ToString
-        End If
-        If txtbox_ICO.Text <> String.Empty Then
-            cls_ReleaseNote.BusinessPartner.ICO = txtbox_ICO.Text.ToString
-        End If
-        If txtbox_PSC.Text <> String.Empty Then
-            cls_ReleaseNote.BusinessPartner.Psc = txtbox_PSC.Text.ToString
-        End If
+        Set_BusinessPartner_FromTextBoxes()
 
         frm.ShowDialog()
         txtbox_City.Text = "Bratislava"
