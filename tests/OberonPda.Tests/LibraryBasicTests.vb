@@ -88,6 +88,7 @@ Public Class LibraryBasicTests
         Assert.Equal("1234.57", Format_Point(1234.567))
 
         Assert.Equal(2.35, mod_Numerics.Round(2.346, 2))
+        Assert.Equal({3.0, 0.13, -1.0}, {mod_Numerics.Round(2.5, 0), mod_Numerics.Round(0.125, 2), mod_Numerics.Round(-0.5, 0)})
         Assert.Equal(2.35, mod_Numerics.Round(2.341, 2, enm_RoundType.Up), 10)
         Assert.Equal(2.34, mod_Numerics.Round(2.349, 2, enm_RoundType.Down), 10)
         Assert.Equal(2.34, mod_Numerics.Round(2.34, 2, enm_RoundType.Up), 10)

@@ -168,11 +168,11 @@ Public Module mod_Numerics
 
                 If u_Places >= 0 Then
 
-                    dblValue = Math.Round(u_Number, u_Places)
+                    dblValue = Math.Round(u_Number, u_Places, MidpointRounding.AwayFromZero)
 
                 ElseIf u_Places < 0 Then
 
-                    dblValue = Math.Round(u_Number, 0)
+                    dblValue = Math.Round(u_Number, 0, MidpointRounding.AwayFromZero)
 
                     dblFactor = (10 ^ Math.Abs(u_Places))
                     dblValue = Math.Round(dblValue / dblFactor, 0)
