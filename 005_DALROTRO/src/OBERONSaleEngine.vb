@@ -2146,7 +2146,7 @@ vyst:
                 End If
 
                 If u_Use_LastPurchacePrice Then
-                    urf_StockCard_Income_Data.PriceWithVAT_Unit_Income = u_StockCard.PriceLastPurchase * 1.2
+                    urf_StockCard_Income_Data.PriceWithVAT_Unit_Income = u_StockCard.PriceLastPurchase * (1 + u_StockCard.VAT_Rate / 100)
 
                     If MAIN.pb_AppEngine.AppConfiguration.Company.PriceRounding_WithVAT >= 2 Then
                         urf_StockCard_Income_Data.PriceWithVAT_Unit_Income = Math.Round(urf_StockCard_Income_Data.PriceWithVAT_Unit_Income, MAIN.pb_AppEngine.AppConfiguration.Company.PriceRounding_WithVAT)
@@ -2185,7 +2185,7 @@ vyst:
                 GoTo vyst
             End If
 
-            urf_StockCard_Income_Data.PriceWithVAT_Unit = u_StockCard.PriceLastPurchase * 1.2
+            urf_StockCard_Income_Data.PriceWithVAT_Unit = u_StockCard.PriceLastPurchase * (1 + u_StockCard.VAT_Rate / 100)
             urf_StockCard_Income_Data.Unit = u_StockCard.Unit
 
             If MAIN.pb_AppEngine.AppConfiguration.Company.PriceRounding_WithVAT >= 2 Then

@@ -255,7 +255,7 @@ Public Class AppDocumentTests
             Dim lc_Water As OBERONSaleEngine.StockCard = Find(Water)
 
             Dim lc_Offer As StockCard_Income_Data = OfferedValues(lc_Note, lc_Milk)
-            Assert.Equal({0.86D, 0D}, {lc_Offer.PriceWithVAT_Unit, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.72 x 1.2
+            Assert.Equal({0.79D, 0D}, {lc_Offer.PriceWithVAT_Unit, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.72 x 1.1 (the card's 10 %)
             Assert.False(lc_Offer.Use_Alternate_Unit)
             lc_Offer.PriceWithVAT_Unit = 0.75D
             Dim lc_Line As New ReceiveNote_Item
@@ -264,7 +264,7 @@ Public Class AppDocumentTests
 
             lc_Offer = OfferedValues(lc_Note, lc_Water)
             Assert.True(lc_Offer.Use_Alternate_Unit)
-            Assert.Equal({0.36D, 2.16D, 6D}, {lc_Offer.PriceWithVAT_Unit, lc_Offer.PriceWithVAT_Unit_Income, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.30 x 1.2, x 6
+            Assert.Equal({0.36D, 2.16D, 6D}, {lc_Offer.PriceWithVAT_Unit, lc_Offer.PriceWithVAT_Unit_Income, CDec(lc_Offer.Unit_Income_Coeficient)})   ' 0.30 x 1.2 (the card's 20 %), x 6
             lc_Offer.Amount = 12D
             lc_Offer.Amount_Income = 2D
             lc_Line = New ReceiveNote_Item
