@@ -640,6 +640,7 @@ Public Class frm_Items
                     ElseIf result = Windows.Forms.DialogResult.Retry Then
                         lc_Result = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardSelect_Inventory(MAIN.pb_AppEngine.OBERONSaleEngine.m_StockCardList_Inventory, u_StockCard)
                         If lc_Result.Result = False Then
+                            Me.TimerBarCode.Enabled = True
                             Exit Sub
                         End If
                     Else
@@ -647,8 +648,10 @@ Public Class frm_Items
                     End If
                 Loop
                 If result = Windows.Forms.DialogResult.Abort Then
+                    Me.TimerBarCode.Enabled = True
                     Exit Sub
                 ElseIf result <> Windows.Forms.DialogResult.OK Then
+                    Me.TimerBarCode.Enabled = True
                     Exit Sub
                 End If
 

@@ -323,6 +323,7 @@ Public Class frm_ReleaseNote_Items
             If lc_DialogResult = Windows.Forms.DialogResult.OK Then
                 AddVal = SolraVo.Basic.Numerics.Val(lc_SetStockCardAmount.txt_AddAmount.Text)
             ElseIf lc_DialogResult = Windows.Forms.DialogResult.Retry Then
+                Me.TimerBarcode.Enabled = True
                 Exit Sub
             End If
 

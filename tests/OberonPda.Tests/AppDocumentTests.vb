@@ -343,6 +343,47 @@ Public Class AppDocumentTests
         End Using
     End Sub
 
+    ' Answers each dialog the item screens open in turn, as the user would: a click on the next of the named buttons.
+    Private Shared Function Clicking(ByVal ParamArray u_Buttons() As String) As EventHandler
+        Dim lc_Buttons As New Queue(Of String)(u_Buttons)
+        Dim lc_Answered As Windows.Forms.Form = Nothing
+        Return Sub(s, e)
+                   Dim lc_Dialog = Windows.Forms.Application.OpenForms.Cast(Of Windows.Forms.Form).LastOrDefault(Function(f) f.Visible AndAlso f.Modal)
+                   If lc_Dialog Is Nothing OrElse lc_Dialog Is lc_Answered OrElse lc_Buttons.Count = 0 Then Return
+                   lc_Answered = lc_Dialog
+                   CType(lc_Dialog.Controls.Find(lc_Buttons.Dequeue(), True)(0), Windows.Forms.Button).PerformClick()
+               End Sub
+    End Function
+
+    ' The release note and order item screens with amounts typed by hand: Späť in the amount dialog (on the order screen, then
+    ' Späť in the card choice it goes back to) adds no line and leaves the screen's scan detection on.
+    <Fact>
+    Public Sub ItemScreens_AmountDialogBack_AddsNothing_ScanDetectionStaysOn()
+        Using lc_Server As New OberonServerFixture
+            StartApp(lc_Server)
+            MAIN.pb_AppEngine.AppConfiguration.Communication.EnterAmountManually = True
+            Dim lc_Note As New ReleaseNote
+            Dim lc_Answers As EventHandler = Clicking("btn_Retry")
+            AddHandler Windows.Forms.Application.Idle, lc_Answers
+            Using lc_Screen As New frm_ReleaseNote_Items(lc_Note)
+                Find(Milk)
+                Assert.Equal(0, lc_Note.ReleaseNote_Items.Count)
+                Assert.True(lc_Screen.TimerBarcode.Enabled)
+            End Using
+            RemoveHandler Windows.Forms.Application.Idle, lc_Answers
+
+            Dim lc_Order As New OrderReceived_Collection
+            lc_Answers = Clicking("btn_OK", "btn_Retry", "btn_Cancel")          ' "Mlieko": two cards
+            AddHandler Windows.Forms.Application.Idle, lc_Answers
+            Using lc_Screen As New frm_Items(lc_Order)
+                Find("Mlieko")
+                Assert.Equal(0, lc_Order.Count)
+                Assert.True(lc_Screen.TimerBarCode.Enabled)
+            End Using
+            RemoveHandler Windows.Forms.Application.Idle, lc_Answers
+        End Using
+    End Sub
+
     Private Shared Function ItemNumbers(ByVal u_Xml As Xml.XmlDocument) As String
         Return String.Join(" ", u_Xml.SelectNodes("//Record/Items/Item/Number").Cast(Of Xml.XmlNode).Select(Function(n) n.InnerText))
     End Function
