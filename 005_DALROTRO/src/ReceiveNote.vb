@@ -639,6 +639,7 @@ Public Class ReceiveNote
         '--- Get stock name by its IDNum --------------------------------------------------------------------------------------------------------------------------------------
         Dim sStockName As String = String.Empty
         uExError = Me.Get_StockNameByIDNum(u_IDNumStock, sStockName)
+        If Not uExError.Result Then Return uExError
 
         uExError = uElementParser.Set_Node_Value("Stock", sStockName, False, False)
         uExError = uElementParser.Set_Node_Value("MovementDocument_Type_Name", "P-Tuzemsko", False, False)

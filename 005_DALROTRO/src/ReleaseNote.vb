@@ -306,6 +306,7 @@ Public Class ReleaseNote
 
         strString = String.Empty
         parser = Me.Get_StockNameByIDNum(u_IDNumStock, strString)
+        If Not parser.Result Then Return parser
         parser = x.Set_Node_Value("Stock", strString, False, False)
         If MAIN.pb_AppEngine.AppConfiguration.Company.MovementDocument_Type_Name <> String.Empty Then
             parser = x.Set_Node_Value("MovementDocument_Type_Name", MAIN.pb_AppEngine.AppConfiguration.Company.MovementDocument_Type_Name, False, False)

@@ -204,6 +204,7 @@ Public Class cls_Order
 
         lc_StockName = String.Empty
         lc_Result_Node = Get_StockNameByIDNum(u_IDNumStock, lc_StockName)
+        If Not lc_Result_Node.Result Then Return lc_Result_Node
         lc_Result_Node = lc_xmlParser.Set_Node_Value("Stock", lc_StockName, False, False)
         lc_Result_Node = lc_xmlParser.Set_Node_Value("MovementDocument_Type_Name", "V-Tuzemsko", False, False)
         lc_Result_Node = lc_xmlParser.Set_Node_Value_Date("Date_Document", Date.Now, False, False)
