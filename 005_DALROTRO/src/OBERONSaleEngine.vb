@@ -2045,7 +2045,7 @@ vyst:
 
             Dim _Return As OBERON_WebService.ResultValueOfString = MAIN.pb_AppEngine.OBERONSaleEngine.StockCardInventoryService.LoginUser(MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginName, MAIN.pb_AppEngine.AppConfiguration.Communication.Webservice_LoginPassword)
 
-            If Not _Return Is Nothing And _Return.result = True Then
+            If Not _Return Is Nothing AndAlso _Return.result = True Then
 
                 m_Result = New OBERON_WebService.ResultValueOfMovementDocument_TypeDataWzKyX03Q
 
