@@ -315,11 +315,11 @@ Public Class OBERONSaleEngine
         p_ComboBox_Index = 0
         If m_StockCardList.data.Items.Length > 1 Then
             prp_StockCards_List = New List(Of StockCardSelect_Item)
-            For lc_StockCardIndex = 0 To m_StockCardList_Inventory.data.Items.Length - 1
+            For lc_StockCardIndex = 0 To m_StockCardList.data.Items.Length - 1
                 Dim _stockCardSelect As New StockCardSelect_Item
-                _stockCardSelect.StockCard_Name = m_StockCardList_Inventory.data.Items(lc_StockCardIndex).Name
-                _stockCardSelect.StockCard_Amount = m_StockCardList_Inventory.data.Items(lc_StockCardIndex).AmountEvidenceActual
-                _stockCardSelect.StockCard_Unit = m_StockCardList_Inventory.data.Items(lc_StockCardIndex).Unit
+                _stockCardSelect.StockCard_Name = m_StockCardList.data.Items(lc_StockCardIndex).Name
+                _stockCardSelect.StockCard_Amount = m_StockCardList.data.Items(lc_StockCardIndex).AmountEvidenceActual
+                _stockCardSelect.StockCard_Unit = m_StockCardList.data.Items(lc_StockCardIndex).Unit
 
                 prp_StockCards_List.Add(_stockCardSelect)
             Next
@@ -329,6 +329,10 @@ Public Class OBERONSaleEngine
             System.Windows.Forms.Cursor.Current = Cursors.Default
 
             _stockCard_Select.ShowDialog()
+
+            If _stockCard_Select.cmb_SelectedItemIndex = -1 Then
+                Return (m_Result)
+            End If
 
             p_ComboBox_Index = _stockCard_Select.cmb_SelectedItemIndex
 
@@ -349,7 +353,7 @@ Public Class OBERONSaleEngine
             .BarCode = lc_Selected_StockCard.BarCode
             .VAT_Rate = lc_Selected_StockCard.VATRate
             .PriceInActionWithVAT = lc_Selected_StockCard.PriceInActionWithVAT
-            .StockCardAmount_Actual = lc_Selected_Inventory_StockCard.AmountEvidenceActual
+            .StockCardAmount_Actual = lc_Selected_StockCard.AmountEvidenceActual
             .Unit = lc_Selected_StockCard.Unit
 
             WeightCode_Calculation(lc_Weight_String, .Unit)

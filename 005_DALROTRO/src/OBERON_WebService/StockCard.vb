@@ -6,6 +6,8 @@ Namespace OBERON_WebService
      System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.datacontract.org/2004/07/Zalvono.OBERON.Services.OBERON")>  _
     Public Class StockCard
         
+        Private amountEvidenceActualField As Decimal
+        
         Private barCodeField As String
         
         Private iDNumField As Long
@@ -47,6 +49,16 @@ Namespace OBERON_WebService
         Private vATRateField As Decimal
         
         Private vATRateFieldSpecified As Boolean
+        
+        '''<remarks/>
+        Public Property AmountEvidenceActual() As Decimal
+            Get
+                Return Me.amountEvidenceActualField
+            End Get
+            Set
+                Me.amountEvidenceActualField = value
+            End Set
+        End Property
         
         '''<remarks/>
         <System.Xml.Serialization.XmlElementAttribute(IsNullable:=true)>  _
