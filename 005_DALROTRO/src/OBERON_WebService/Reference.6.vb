@@ -29,7 +29,7 @@ Namespace OBERON_WebService
         
         Private externalSystemIdentifierField As String
         
-        Private graphicalViewColorField As System.Drawing.Color
+        Private graphicalViewColorField As Color
         
         Private graphicalViewFontBoldField As Boolean
         
@@ -163,7 +163,7 @@ Namespace OBERON_WebService
             End Set
         End Property
         
-        Public Property GraphicalViewColor() As System.Drawing.Color
+        Public Property GraphicalViewColor() As Color
             Get
                 Return Me.graphicalViewColorField
             End Get
