@@ -168,7 +168,7 @@ Public Class AppDocumentTests
                 lc_Note.Add(lc_Line, True)
             Next
             Assert.Equal({15D, 12D}, lc_Note.ReceiveNote_Items.Select(Function(l) l.AmountToSell))
-            Assert.Equal(17.22D, lc_Note.TotalPrice)                    ' 15 x 0.86 + 12 x 0.36
+            Assert.Equal(16.17D, lc_Note.TotalPrice)                    ' 15 x 0.79 + 12 x 0.36
 
             Dim lc_Before As Decimal() = {Evidence(Milk), Evidence(Water)}
             Dim lc_Sent As New List(Of Xml.XmlDocument)
